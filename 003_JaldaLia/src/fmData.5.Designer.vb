@@ -1,0 +1,50 @@
+Partial Class fmData
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnFilterKategori As System.Windows.Forms.Button
+    Friend WithEvents cbFolder As System.Windows.Forms.ComboBox
+    Friend WithEvents cbKategori As System.Windows.Forms.ComboBox
+    Friend WithEvents lblFilterBahasa As System.Windows.Forms.Label
+    Friend WithEvents lblFilterFolder As System.Windows.Forms.Label
+    Friend WithEvents lblFilterKategori As System.Windows.Forms.Label
+    Friend WithEvents VideoPanel As System.Windows.Forms.Panel
+    Friend WithEvents btnEffect As System.Windows.Forms.Button
+    Friend WithEvents btnPreview As System.Windows.Forms.Button
+    Friend WithEvents spinBalance2 As JaldaLia.spinBtn
+    Friend WithEvents spinVolume As JaldaLia.spinBtn
+    Friend WithEvents spinTranspose As JaldaLia.spinBtn
+    Friend WithEvents spinBalance As JaldaLia.spinBtn
+    Friend WithEvents vidTrackBar As JaldaLia.gTrackBar
+    Friend WithEvents lblAdmin As System.Windows.Forms.Label
+    Friend WithEvents btnMoveUp As System.Windows.Forms.Button
+    Friend WithEvents btnMoveDown As System.Windows.Forms.Button
+    Friend WithEvents btnLock As System.Windows.Forms.Button
+    Friend WithEvents lblPlaylist As System.Windows.Forms.Label
+    Friend WithEvents mnUtama As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnDatabaseKaraoke As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnPLaylist As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnInterface As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnVideo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnTambahFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnTambahFolder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnTambahKomputer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnLoadDB As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnSimpanDB As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnSaveDBonExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnKosongkanDB As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnTambahOtomatis As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnLoadPL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnSimpanPL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnDualMonitor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnEditDB As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnPassword As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnPasswordOnExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnSetPassword As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnAudio As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnBackupDB As System.Windows.Forms.ToolStripMenuItem
+End Class

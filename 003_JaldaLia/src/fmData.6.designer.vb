@@ -1,0 +1,52 @@
+Partial Class fmData
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnOptimasiDB As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnVidOnSecMonitor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnForceSinglePrimer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnForceSingleSecunder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnVol As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnVolumeAwal As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnVolumeTB As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents mnVolMax As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnVolMakTB As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PutarVideoDenganVolumeAwalToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnVolResetStartup As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnVolumeResetDB As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnVolumeLastSetting As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnBalance As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnBalanceLEFT As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnBalanceSTEREO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnBalanceRIGHT As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnBalanceDB As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AcceleratorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnDirect3D As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnDirectX As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnHardware As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PerformanceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnHighQ As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnMedQ As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnLowQ As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnSimpanPlaylistExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnRunText As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnRText1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnRTBox1 As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents mnRText2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnRTBox2 As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents mnRText3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnRTBox3 As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents mnBalanceLastSetting As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnTranspose As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnTransposeNormal As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnTransposeDB As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnTransposeLastSeting As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bgwIncludeSubFOlder As System.ComponentModel.BackgroundWorker
+    Friend WithEvents tmLoadHDD As System.Windows.Forms.Timer
+    Friend WithEvents bgw2 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents btnFB As System.Windows.Forms.Button
+    Friend WithEvents btnCallW As System.Windows.Forms.Button
+    Friend WithEvents lblCallW As System.Windows.Forms.Label
+    Friend WithEvents lblFB As System.Windows.Forms.Label
+End Class

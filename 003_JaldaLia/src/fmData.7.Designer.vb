@@ -1,0 +1,56 @@
+Partial Class fmData
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnBackground As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnNoBackground As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnLogo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fontDlg As System.Windows.Forms.FontDialog
+    Friend WithEvents mnFont As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnNamaFont As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnFontName As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents mnStyleFont As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnFontStyle As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents pnlBalance As JaldaLia.DoubleBufferPanel
+    Friend WithEvents pnlTranspose As JaldaLia.DoubleBufferPanel
+    Friend WithEvents pnlVolume As JaldaLia.DoubleBufferPanel
+    Friend WithEvents mnBG01 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnBG02 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnBG03 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnBG As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnAbout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnBahasa As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnCBBahasa As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents dgDownload As System.Windows.Forms.DataGridView
+    Friend WithEvents mnDisableRunningText As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BreakVideoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EnableBreakVideoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LoadBreakVideoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents lblPetunjuk As System.Windows.Forms.Label
+    Friend WithEvents cbFolderD As System.Windows.Forms.ComboBox
+    Friend WithEvents cbKategoriD As System.Windows.Forms.ComboBox
+    Friend WithEvents cbBahasaD As System.Windows.Forms.ComboBox
+    Friend WithEvents RequestCommercialModeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmsEditDB As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cmsSwitchJP As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmsSwitchJB As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmsSwitchJK As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmsSwitchPB As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmsSwitchPK As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmsSwitchBK As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmsCopy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmsPaste As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmsDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnOption As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator16 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnPasswordProtected As System.Windows.Forms.ToolStripMenuItem
+End Class

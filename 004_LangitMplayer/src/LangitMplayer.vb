@@ -1,0 +1,156 @@
+Imports System.IO
+Imports System.Linq
+
+Public Class LangitMplayer
+
+    ' Langit MPlayer V 1.0.0.1
+    Sub New()
+        My.Application.ChangeCulture("en-US")
+
+        Dim dirSilangitTemp As String = Path.GetTempPath
+        Dim strFileSize As String = Path.GetTempPath + "silangit.flv"
+        Dim strFileNotFound As String = Path.GetTempPath + "FileNotFound.wmv"
+        Dim subFontTemp As String = Path.GetTempPath + "mplayer\subfont.ttf"
+        Dim MPlDirTemp As String = Path.GetTempPath + "mplayer"
+        Dim dbDirTemp As String = Path.GetTempPath + "langitDB.csv"
+
+        Try
+            ' Extraction runs again on every start until LangitMplayer.exe exists in the temp
+            ' folder. LMP.exe alone does not count.
+            If File.Exists(dirSilangitTemp + "LangitMplayer.exe") = False Then
+                WriteResourceFile(dirSilangitTemp + "LMP.exe", My.Resources.LMP)
+                Dim commandPlayerCopy As New Process
+                commandPlayerCopy.StartInfo.FileName = dirSilangitTemp + "LMP.exe"
+                commandPlayerCopy.StartInfo.UseShellExecute = False
+                commandPlayerCopy.StartInfo.CreateNoWindow = True
+                commandPlayerCopy.StartInfo.Arguments = "-y"
+                commandPlayerCopy.Start()
+
+            End If
+        Catch ex As Exception
+            MsgBox("Gagal Mengcopy LangitMplayer" + ex.ToString)
+        End Try
+        Try
+            If File.Exists(dirSilangitTemp + "langitff.exe") = False Then
+                WriteResourceFile(dirSilangitTemp + "lff.exe", My.Resources.lff)
+
+                Dim commandffConverterCopy As New Process
+                commandffConverterCopy.StartInfo.FileName = dirSilangitTemp + "lff.exe"
+                commandffConverterCopy.StartInfo.UseShellExecute = False
+                commandffConverterCopy.StartInfo.CreateNoWindow = True
+                commandffConverterCopy.StartInfo.Arguments = "-y"
+                commandffConverterCopy.Start()
+            End If
+        Catch ex As Exception
+            MsgBox("Gagal Mengcopy LangitMplayer" + ex.ToString)
+        End Try
+        Try
+            If File.Exists(dirSilangitTemp + "logoRec.png") = False Then
+                My.Resources.logoRec.Save(dirSilangitTemp + "logoRec.png")
+            End If
+        Catch ex As Exception
+            MsgBox("Gagal Mengcopy logoRec.png converter" + ex.ToString)
+        End Try
+
+        Try
+            If File.Exists(strFileSize) = False Then
+                File.WriteAllBytes(strFileSize, My.Resources.silangit)
+            End If
+        Catch ex As Exception
+            MsgBox("Gagal Mengcopy Video Start ke temporary path" + ex.ToString)
+        End Try
+        Try
+            If File.Exists(strFileNotFound) = False Then
+                File.WriteAllBytes(strFileNotFound, My.Resources.FileNotFound)
+            End If
+        Catch ex As Exception
+            MsgBox("Gagal Mengcopy Video Start ke temporary path" + ex.ToString)
+        End Try
+        Try
+            If Directory.Exists(MPlDirTemp) = False Then
+                Directory.CreateDirectory(MPlDirTemp)
+            End If
+        Catch ex As Exception
+
+        End Try
+        Try
+            ' This write needs the mplayer folder created just above. Its failure, like the
+            ' two around it, is silently ignored.
+            If File.Exists(subFontTemp) = False Then
+                File.WriteAllBytes(subFontTemp, My.Resources.subfont)
+            End If
+        Catch ex As Exception
+
+        End Try
+        Try
+            If File.Exists(dbDirTemp) = False Then
+                File.WriteAllBytes(dbDirTemp, My.Resources.langitDB)
+            End If
+        Catch ex As Exception
+
+        End Try
+
+
+        ' These three steps have no Try block here, so any exception they throw leaves the
+        ' constructor, unlike the earlier steps.
+        iisCopy()
+        hostConfigCopy()
+        ' The processes started above are not awaited, so their output may still be appearing
+        ' when this constructor returns.
+        Threading.Thread.Sleep(500)
+        webHostCopy()
+    End Sub
+    Sub iisCopy()
+        ' Skipped once iisexpress.exe is present under the temp IIS Express folder.
+        If File.Exists(Path.GetTempPath + "IIS Express\iisexpress.exe") = False Then
+            Dim iisPath = Path.GetTempPath + "langitIISE.exe"
+            WriteResourceFile(iisPath, My.Resources.langitIISE)
+
+            Dim langitIISE As New Process
+
+            langitIISE.StartInfo.FileName = iisPath
+            langitIISE.StartInfo.UseShellExecute = False
+            langitIISE.StartInfo.CreateNoWindow = True
+            langitIISE.StartInfo.Arguments = "-y"
+            langitIISE.Start()
+        End If
+    End Sub
+
+    Sub webHostCopy()
+        ' Web.config inside LangitWebHost is the marker that the web host was already
+        ' extracted.
+        If File.Exists(Path.GetTempPath + "LangitWebHost\Web.config") = False Then
+            Dim webHostPath = Path.GetTempPath + "LangitWebHost.exe"
+
+            WriteResourceFile(webHostPath, My.Resources.LangitWebHost)
+
+            Dim liwhp As New Process
+            liwhp.StartInfo.FileName = webHostPath
+            liwhp.StartInfo.UseShellExecute = False
+            liwhp.StartInfo.CreateNoWindow = True
+            liwhp.StartInfo.Arguments = "-y"
+            liwhp.Start()
+        End If
+    End Sub
+    Private Sub WriteResourceFile(filePath As String, data As Byte())
+        ' Rewrites the file only if it is missing or its bytes differ from the resource. The
+        ' existing file is read in full for the comparison.
+        If File.Exists(filePath) = False OrElse Not File.ReadAllBytes(filePath).SequenceEqual(data) Then
+            File.WriteAllBytes(filePath, data)
+        End If
+    End Sub
+    Sub hostConfigCopy()
+        Dim langitHostConfigPath = Path.GetTempPath + "LangitHost.config"
+        Dim langitHostPath = Path.GetTempPath + "LangitWebHost"
+
+        ' Replaces the placeholder token with the LangitWebHost folder path, so the site's
+        ' physicalPath points at the unpacked web host.
+        Dim secData = My.Resources.LangitHostConfig.ToString.Replace("l4n61T", langitHostPath)
+        ' An existing config is never updated, so a changed resource or temp path only takes
+        ' effect after the file is deleted.
+        If File.Exists(langitHostConfigPath) = False Then
+            File.WriteAllText(langitHostConfigPath, secData)
+        End If
+    End Sub
+
+End Class
