@@ -21,6 +21,7 @@ Public Class UpdaterTests
     Public Sub ReplacesJaldaLiaWithTheUpdateAndStartsIt_OrJustExits()
         Dim updating = RunUpdater(True), idle = RunUpdater(False)
         Assert.True(updating.WaitForExit(60000) And idle.WaitForExit(60000))
+        Assert.Equal(0, updating.ExitCode + idle.ExitCode)
         Dim dir = updating.StartInfo.WorkingDirectory
         Threading.Thread.Sleep(1000)
         Assert.False(File.Exists(Path.Combine(dir, "JaldaLiaUpdate.exe")))
