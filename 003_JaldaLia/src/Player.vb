@@ -247,6 +247,8 @@ Public Class Player
         video.StartInfo.RedirectStandardOutput = True
         video.StartInfo.CreateNoWindow = True
         video.EnableRaisingEvents = True
+        ' Exited then runs on this form's thread, where fmData is the visible form.
+        video.SynchronizingObject = Me
 
         sd.StartInfo.FileName = MP
         sd.StartInfo.UseShellExecute = False

@@ -7,8 +7,9 @@ Partial Public Class fmData
 #Region "Designer Events"
 
     Private Sub fmData_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Ends the whole application, so any other open forms close along with this window.
-        Application.Exit()
+        ' Ends the whole application, so any other open forms close along with this window. Mono's
+        ' Application.Exit raises this event again, hence not from inside Application.Exit.
+        If e.CloseReason <> CloseReason.ApplicationExitCall Then Application.Exit()
     End Sub
 
     Private Sub fmData_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -501,13 +501,13 @@ Handles btO.MouseDown, btP.MouseDown, btQ.MouseDown, btR.MouseDown, btS.MouseDow
 
     Private Sub dgAll_RowsRemoved(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs) Handles dgAll.RowsRemoved, dgDownload.RowsRemoved
         ' This must stay identical to the RowsAdded handler, so the maximum and the header also
-        ' follow removals.
+        ' follow removals. Mono removes the rows of a rebound grid after its columns.
         scrBarAll.maksimum = sender.RowCount - 1
         Dim indexjdl As Integer = 0
         If sender Is dgAll Then
             indexjdl = 1
         End If
-        sender.Columns(indexjdl).HeaderText = "JUDUL (" & sender.RowCount & ")"
+        If sender.ColumnCount > indexjdl Then sender.Columns(indexjdl).HeaderText = "JUDUL (" & sender.RowCount & ")"
     End Sub
 
     Private Sub dgAll_Scroll(sender As System.Object, e As System.Windows.Forms.ScrollEventArgs) Handles dgAll.Scroll, dgDownload.Scroll

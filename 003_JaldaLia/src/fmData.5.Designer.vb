@@ -14,7 +14,7 @@ Partial Class fmData
     Friend WithEvents spinVolume As JaldaLia.spinBtn
     Friend WithEvents spinTranspose As JaldaLia.spinBtn
     Friend WithEvents spinBalance As JaldaLia.spinBtn
-    Friend WithEvents vidTrackBar As JaldaLia.gTrackBar
+    Friend WithEvents vidTrackBar As LangitRsc2.gTrackBar
     Friend WithEvents lblAdmin As System.Windows.Forms.Label
     Friend WithEvents btnMoveUp As System.Windows.Forms.Button
     Friend WithEvents btnMoveDown As System.Windows.Forms.Button

@@ -277,7 +277,7 @@ Partial Class fmData
         Me.lblPetunjuk = New System.Windows.Forms.Label()
         Me.tmrRecording = New System.Windows.Forms.Timer(Me.components)
         Me.bgwRecording = New System.ComponentModel.BackgroundWorker()
-        Me.vidTrackBar = New JaldaLia.gTrackBar()
+        Me.vidTrackBar = New LangitRsc2.gTrackBar()
         Me.scrBarPlaylist = New JaldaLia.VScrollBarKu()
         Me.spinBalance2 = New JaldaLia.spinBtn()
         Me.ToolStripSeparator20 = New System.Windows.Forms.ToolStripSeparator()
@@ -3147,7 +3147,7 @@ Partial Class fmData
         Border1.Highlight = System.Drawing.Color.Yellow
         Me.vidTrackBar.AButColor = Border1
         Me.vidTrackBar.BackColor = System.Drawing.Color.Transparent
-        Me.vidTrackBar.BrushStyle = JaldaLia.gTrackBar.eBrushStyle.Linear2
+        Me.vidTrackBar.BrushStyle = LangitRsc2.gTrackBar.eBrushStyle.Linear2
         Border1Button.Border = System.Drawing.Color.GreenYellow
         Border1Button.Face = System.Drawing.Color.Coral
         Border1Button.Highlight = System.Drawing.Color.AliceBlue
@@ -3180,7 +3180,7 @@ Partial Class fmData
         Me.vidTrackBar.UpDownShow = False
         Me.vidTrackBar.Value = 0
         Me.vidTrackBar.ValueAdjusted = 0.0!
-        Me.vidTrackBar.ValueDivisor = JaldaLia.gTrackBar.eValueDivisor.e1
+        Me.vidTrackBar.ValueDivisor = LangitRsc2.gTrackBar.eValueDivisor.e1
         Me.vidTrackBar.ValueStrFormat = Nothing
         '
         'scrBarPlaylist
