@@ -155,6 +155,8 @@ Public Class Player
     ''' The MPlayer child processes keep running after the form closes unless killed here.
     ''' </summary>
     Private Sub Player_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' The form's thread no longer takes the exit of a killed song.
+        video.SynchronizingObject = Nothing
         KillAll()
     End Sub
 
@@ -197,15 +199,15 @@ Public Class Player
             IVF = Application.StartupPath + "\JaldaLia\Tools\silangit.flv"
         End If
 
-        ' Row 1 picks the video output: "1" gives directx without acceleration, anything else
-        ' gives direct3d.
+        ' Row 1 picks the video output: "1" gives directx without acceleration, "2" the player's
+        ' own choice, anything else direct3d.
         If Background.cfg.dtConfig.Rows(1)(1).ToString = "0" Then
             VidOption = "-vo direct3d "
 
         ElseIf Background.cfg.dtConfig.Rows(1)(1).ToString = "1" Then
             VidOption = "-vo directx:noaccel "
 
-        ElseIf Background.cfg.dtConfig.Rows(1)(1).ToString = "1" Then
+        ElseIf Background.cfg.dtConfig.Rows(1)(1).ToString = "2" Then
             VidOption = ""
         Else
             VidOption = "-vo direct3d "
@@ -218,7 +220,7 @@ Public Class Player
         ElseIf Background.cfg.dtConfig.Rows(2)(1).ToString = "1" Then
             framedrop = "-framedrop "
         Else
-            framedrop = "−hardframedrop "
+            framedrop = "-hardframedrop "
         End If
 
         firstPlay = True
@@ -316,7 +318,7 @@ Public Class Player
             ' Blocks until the dummy process's identify output has been read.
             timeLength = getTimeLength(IVF)
 
-            idle.StartInfo.Arguments = " -wid " & widVideo & " −osdlevel 0 -slave −really-quiet " + VidOption + "-ao dsound " + framedrop + "-aspect " & AspekRasio & " -softvol -fs -af scaletempo=scale=1:speed=tempo -speed 1 -volume " & volume & " " & pathna
+            idle.StartInfo.Arguments = " -wid " & widVideo & " -osdlevel 0 -slave -really-quiet " + VidOption + "-ao dsound " + framedrop + "-aspect " & AspekRasio & " -softvol -fs -af scaletempo=scale=1:speed=tempo -speed 1 -volume " & volume & " " & pathna
             idle.Start()
             firstPlay = False
         End If
@@ -424,12 +426,12 @@ Public Class Player
 
                 ' Quoted so a path with spaces reaches MPlayer as one argument.
                 pathna = Chr(34) + pathna + Chr(34)
-                video.StartInfo.Arguments = " -wid " & widVideo & " −osdlevel 0 -slave −really-quiet " + VidOption + "-ao dsound " + framedrop + "-aspect " & AspekRasio & " -softvol " + softVolMax + "-fs -af volnorm=2:0.25 " + _
-    resampleRate + extraStereo + subWofer + removeNoise + headphoneImprove + "-af scaletempo=scale=1:speed=tempo -speed 1 -volume " & volume & " " & pathna
+                video.StartInfo.Arguments = " -wid " & widVideo & " -osdlevel 0 -slave -really-quiet " + VidOption + "-ao dsound " + framedrop + "-aspect " & AspekRasio & " -softvol " + softVolMax + "-fs -af volnorm=2:0.25 " + _
+    resampleRate + extraStereo + subWofer + removeNoise + headphoneImprove + "-af-add scaletempo=scale=1:speed=tempo -speed 1 -volume " & volume & " " & pathna
                 ' The audio process starts at volume 0. setTranspose and setVolume later decide
                 ' which process is heard.
                 audio.StartInfo.Arguments = " -wid " & widAudio & " -vo null -ao dsound -softvol " + softVolMax + "-slave -really-quiet -volume 0 " + _
-                resampleRate + extraStereo + subWofer + removeNoise + headphoneImprove + "-af scaletempo=scale=1:speed=pitch af volnorm=2:0.25 " + pathna
+                resampleRate + extraStereo + subWofer + removeNoise + headphoneImprove + "-af-add scaletempo=scale=1:speed=pitch -af-add volnorm=2:0.25 " + pathna
 
                 ' Started back to back so both begin near the same position. Seeks are always sent
                 ' to both.
@@ -606,7 +608,7 @@ Public Class Player
 
     Public Sub switchRatio(ByVal ratio As Double)
         If playerRun Then
-            video.StandardInput.Write("pausing_keep_force set_property switch_ratio " & ratio & vbCrLf)
+            video.StandardInput.Write("pausing_keep_force switch_ratio " & ratio & vbCrLf)
         End If
     End Sub
 
@@ -879,7 +881,7 @@ Public Class Player
 
         pathna = Chr(34) + pathna + Chr(34)
 
-        idle.StartInfo.Arguments = " -wid " & widVideo & " −osdlevel 0 -slave −really-quiet " + VidOption + "-ao dsound " + framedrop + "-aspect " & AspekRasio & " -softvol -fs -af scaletempo=scale=1:speed=tempo -speed 1 -volume " & volume & " " & pathna
+        idle.StartInfo.Arguments = " -wid " & widVideo & " -osdlevel 0 -slave -really-quiet " + VidOption + "-ao dsound " + framedrop + "-aspect " & AspekRasio & " -softvol -fs -af scaletempo=scale=1:speed=tempo -speed 1 -volume " & volume & " " & pathna
         idle.Start()
     End Sub
 
@@ -1642,8 +1644,8 @@ Public Class Player
     End Sub
 
     ''' <summary>
-    ''' One step per tick, at the default 100 ms interval. Ticks 0-19 lower the volume by 5 while it
-    ''' is at least 5, so 80 reaches 0 by tick 16. Tick 20 seeks back to the saved position. Ticks
+    ''' One step per tick, at the default 100 ms interval. Ticks 0-9 lower the volume by 5 while it
+    ''' is at least 5; tick 10 queues the song again and restarts it. Tick 20 seeks back to the saved position. Ticks
     ''' 20-29 raise the volume by 10 while it is below the saved value. Tick 30 restores the saved
     ''' value and resumes tmPlayer.
     ''' </summary>
@@ -1661,7 +1663,7 @@ Public Class Player
                 setVolume(volume)
             End If
 
-        ElseIf ctrAplyFilter >= 20 Then
+        ElseIf ctrAplyFilter >= 10 Then
             If ctrAplyFilter = 10 Then
                 setVolume(0)
                 Dim curRow As DataRow = Background.cfg.dtPlayList.NewRow()
@@ -1675,6 +1677,8 @@ Public Class Player
 
                 Background.cfg.dtPlayList.Rows.InsertAt(curRow, 0)
                 NextVid()
+                ' The song restarts now with the new options, so the seek at tick 20 finds it running.
+                tmPlayer.Start()
 
             End If
         ElseIf ctrAplyFilter >= 0 Then

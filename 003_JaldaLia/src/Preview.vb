@@ -158,7 +158,7 @@ Public Class Preview
                         ' -slave makes the player read commands from standard input, which needs
                         ' RedirectStandardInput; -wid draws the video into the panel and -volume 0
                         ' keeps the preview muted.
-                        previewVideo.StartInfo.Arguments = " -wid " & ctlHandle & " " & "−osdlevel 0 -slave −really-quiet " & vops & "-ao dsound -hardframedrop -aspect " & _
+                        previewVideo.StartInfo.Arguments = " -wid " & ctlHandle & " " & "-osdlevel 0 -slave -really-quiet " & vops & "-ao dsound -hardframedrop -aspect " & _
                                                             screenratio & " -softvol -fs -af scaletempo=scale=1:speed=tempo -speed 1 -volume 0 " & filename
                         previewVideo.Start()
                         tmrPreview.Start()
