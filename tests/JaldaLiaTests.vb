@@ -22,4 +22,78 @@ Public Class JaldaLiaTests
             Assert.Contains(JaldaLiaApp.Mplayers(), Function(commandLine) commandLine.StartsWith("mplayer -wid") And commandLine.EndsWith(two))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub OptionsAndTheSongListStayAfterARestart()
+        Dim one = JaldaLiaApp.Clip("Lagu Satu_Penyanyi A_Indonesia_Pop.mp4")
+        Using app As New JaldaLiaApp()
+            app.Ui(Sub()
+                       MyProject.Forms.fmData.parseFile(one)
+                       MyProject.Forms.fmData.mnSaveDBonExit.PerformClick()
+                       MyProject.Forms.fmData.mnTambahOtomatis.PerformClick()
+                       MyProject.Forms.fmData.mnDisableFB.PerformClick()
+                       MyProject.Forms.fmData.mnCBBahasa.SelectedIndex = 1
+                   End Sub)
+        End Using
+        Using app As New JaldaLiaApp(fresh:=False)
+            Assert.True(app.Ui(Function() MyProject.Forms.fmData.mnSaveDBonExit.Checked And MyProject.Forms.fmData.mnTambahOtomatis.Checked And Not MyProject.Forms.fmData.btnFB.Visible))
+            Assert.Equal("Add File", app.Ui(Function() MyProject.Forms.fmData.mnTambahFile.Text))
+            Assert.Equal(one, app.Ui(Function() MyProject.Forms.fmData.dgAll.Item(6, 0).Value))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SearchAndTheFiltersNarrowTheList()
+        Using app As New JaldaLiaApp()
+            app.Ui(Sub()
+                       MyProject.Forms.fmData.parseFile(JaldaLiaApp.Clip("Lagu Satu_Penyanyi A_Indonesia_Pop.mp4"))
+                       MyProject.Forms.fmData.parseFile(JaldaLiaApp.Clip("Song Two_Singer B_English_Rock.avi"))
+                   End Sub)
+            app.Ui(Sub() MyProject.Forms.fmData.tbSearch.Text = "singer")
+            Assert.Equal(1, app.Ui(Function() MyProject.Forms.fmData.dgAll.RowCount))
+            app.Ui(Sub()
+                       MyProject.Forms.fmData.tbSearch.Text = ""
+                       MyProject.Forms.fmData.cbBahasa.SelectedItem = "Indonesia"
+                   End Sub)
+            Assert.Equal("Bahasa : Indonesia", app.Ui(Function() MyProject.Forms.fmData.lblFilterBahasa.Text))
+            Assert.Equal("Lagu Satu", app.Ui(Function() MyProject.Forms.fmData.dgAll.Item(1, 0).Value))
+            Assert.Equal(1, app.Ui(Function() MyProject.Forms.fmData.dgAll.RowCount))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AudioMenusRestartTheSongWithTheirOptions()
+        Dim one = JaldaLiaApp.Clip("Lagu Satu_Penyanyi A_Indonesia_Pop.mp4", 60)
+        Using app As New JaldaLiaApp()
+            app.Ui(Sub() MyProject.Forms.Background.cfg.dtPlayList.Rows.Add("Lagu Satu", one))
+            Assert.True(app.WaitFor(Function() MyProject.Forms.Player.playerRun))
+            Threading.Thread.Sleep(3000)
+            app.Ui(Sub()
+                       MyProject.Forms.fmData.mnVolMax200.PerformClick()
+                       MyProject.Forms.fmData.mnSR480.PerformClick()
+                       MyProject.Forms.fmData.mnExtraStereo.PerformClick()
+                   End Sub)
+            Assert.True(app.WaitFor(Function() JaldaLiaApp.Mplayers().Any(Function(c) c.Contains("-softvol-max 200 ") And c.Contains("-srate 48000 ") And c.Contains("-af-add extrastereo "))))
+            Assert.True(app.WaitFor(Function() MyProject.Forms.Player.timePos > 3 And MyProject.Forms.Player.playerRun))
+            app.Ui(Sub() MyProject.Forms.fmData.mnExtraStereo.PerformClick())
+            Assert.True(app.WaitFor(Function() JaldaLiaApp.Mplayers().Any(Function(c) c.Contains("-srate 48000 ") And Not c.Contains("extrastereo"))))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RemoteDbOnListsTheRemoteFilesSongs()
+        Dim remote = Path.Combine(JaldaLiaApp.Folder, "remote.jaldaLia")
+        Using app As New JaldaLiaApp()
+            app.Ui(Sub()
+                       Dim cfg = MyProject.Forms.Background.cfg
+                       Dim table = cfg.dtJaldaLia.Clone()
+                       table.Rows.Add(Enumerable.Range(0, 26).Select(Function(i) If(i = 1, "Remote Song", If(i = 6, "/music/remote.mp4", "0"))).ToArray())
+                       Call New JaldaLia.fileKUtabel().keFile(remote, vbTab, table)
+                       cfg.dtConfig.Rows(32)(1) = remote
+                       MyProject.Forms.fmData.mnRemoteDB.PerformClick()
+                   End Sub)
+            Assert.Equal("Remote Song", app.Ui(Function() MyProject.Forms.fmData.dgAll.Item(1, 0).Value))
+            Assert.Equal("remote.jaldaLia", app.Ui(Function() MyProject.Forms.fmData.mnPathRemoteDB.Text))
+        End Using
+    End Sub
 End Class

@@ -98,10 +98,19 @@ Public Class Konfigurasi
         Dim inggris = dtConfig.Rows(0)(1).ToString = "1"
         For Each nama In english.Keys
             Dim item As Object = fmData.Controls.Find(nama, True).FirstOrDefault()
-            If item Is Nothing Then item = fmData.mnUtama.Items.Find(nama, True).FirstOrDefault()
+            If item Is Nothing Then item = cariMenu(fmData.mnUtama.Items, nama)
             If item Is Nothing Then Continue For
             If Not asli.ContainsKey(nama) Then asli(nama) = item.Text
             item.Text = If(inggris, english(nama), asli(nama))
         Next
     End Sub
+
+    Private Shared Function cariMenu(ByVal items As ToolStripItemCollection, ByVal nama As String) As ToolStripItem
+        For Each item As ToolStripItem In items
+            If item.Name = nama Then Return item
+            Dim anak = If(TypeOf item Is ToolStripDropDownItem, cariMenu(CType(item, ToolStripDropDownItem).DropDownItems, nama), Nothing)
+            If anak IsNot Nothing Then Return anak
+        Next
+        Return Nothing
+    End Function
 End Class

@@ -155,8 +155,8 @@ Public Class Player
     ''' The MPlayer child processes keep running after the form closes unless killed here.
     ''' </summary>
     Private Sub Player_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' The form's thread no longer takes the exit of a killed song.
-        video.SynchronizingObject = Nothing
+        ' A song killed here raises no exit: the form is closing.
+        video.EnableRaisingEvents = False
         KillAll()
     End Sub
 
