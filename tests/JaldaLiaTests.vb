@@ -96,4 +96,32 @@ Public Class JaldaLiaTests
             Assert.Equal("remote.jaldaLia", app.Ui(Function() MyProject.Forms.fmData.mnPathRemoteDB.Text))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub RecordingSavesTheSongWithTheVoiceAndListsItAsRekaman()
+        Dim one = JaldaLiaApp.Clip("Lagu Satu_Penyanyi A_Indonesia_Pop.mp4", 60)
+        Dim folder = Path.Combine(JaldaLiaApp.Folder, "JaldaLia", "Rekaman")
+        If Directory.Exists(folder) Then Directory.Delete(folder, True)
+        Using app As New JaldaLiaApp()
+            app.Ui(Sub()
+                       MyProject.Forms.fmData.parseFile(one)
+                       MyProject.Forms.Background.cfg.dtPlayList.Rows.Add("Lagu Satu", one)
+                   End Sub)
+            Assert.True(app.WaitFor(Function() MyProject.Forms.Player.playerRun))
+            app.Ui(Sub() MyProject.Forms.fmData.btnRecording.PerformClick())
+            Assert.True(app.Ui(Function() MyProject.Forms.fmData.sedangMerekam And MyProject.Forms.Player.pbRecording.Visible))
+            Threading.Thread.Sleep(5000)
+            app.Ui(Sub() MyProject.Forms.fmData.btnRecording.PerformClick())
+            Assert.True(app.WaitFor(Function() MyProject.Forms.Background.cfg.dtJaldaLia.Select("Genre = 'Rekaman'").Length = 1, 60))
+            Dim saved = app.Ui(Function() MyProject.Forms.Background.cfg.dtJaldaLia.Select("Genre = 'Rekaman'")(0))
+            Assert.Equal("Lagu Satu", saved("Judul").ToString.Substring(0, 9))
+            Dim probe = Process.Start(New ProcessStartInfo("ffprobe", "-v error -show_entries format=duration:stream=codec_type -of csv=p=0 """ & saved("Path").ToString.Replace("\", "/") & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Dim info = probe.StandardOutput.ReadToEnd()
+            Assert.Contains("video", info)
+            Assert.Contains("audio", info)
+            Dim seconds = Double.Parse(info.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Last(), Globalization.CultureInfo.InvariantCulture)
+            Assert.InRange(seconds, 4.0, 7.0)
+            Assert.Empty(Directory.GetFiles(folder, "*.wav"))
+        End Using
+    End Sub
 End Class

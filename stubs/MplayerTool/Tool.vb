@@ -1,7 +1,7 @@
 ' STAND-IN for the maker's Windows builds of MPlayer and ffmpeg (LangitMplayer.exe, DorrezaMplayer.exe,
 ' langitff.exe). It replaces itself (execvp) with Debian's mplayer, or with ffmpeg when its own file
 ' name holds "ff", so the caller's process, arguments, standard input and output go on to the real tool.
-' The Windows-only MPlayer drivers are mapped to ones that work here.
+' The Windows-only MPlayer drivers and Windows paths are mapped to ones that work here.
 Imports System.Runtime.InteropServices
 
 Module Tool
@@ -20,6 +20,8 @@ Module Tool
             ElseIf program = "mplayer" AndAlso i > 0 AndAlso args(i - 1) = "-ao" AndAlso a.StartsWith("dsound") Then
                 a = "pulse,alsa,null,"
             End If
+            ' A Windows path (backslashes) becomes this system's where the file or its folder is here.
+            If a.Contains("\") AndAlso (IO.File.Exists(a.Replace("\"c, "/"c)) OrElse IO.Directory.Exists(IO.Path.GetDirectoryName(a.Replace("\"c, "/"c)))) Then a = a.Replace("\"c, "/"c)
             argv.Add(a)
         Next
         argv.Add(Nothing)

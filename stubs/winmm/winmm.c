@@ -54,6 +54,7 @@ int mciSendString(const uint16_t *perintahW, uint16_t *balasan, unsigned ukuran,
         char *awal = strchr(perintah, '"'), *akhir = awal ? strrchr(perintah, '"') : NULL;
         if (!awal || akhir == awal) return 263;
         *akhir = 0;
+        for (char *c = awal + 1; *c; c++) if (*c == '\\') *c = '/'; /* a Windows path */
         return simpanWav(awal + 1);
     }
     return 274; /* MCIERR_UNRECOGNIZED_COMMAND */
