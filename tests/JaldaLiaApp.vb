@@ -8,11 +8,26 @@ Imports JaldaLia
 ' the program's data lives in JaldaLia\Data here.
 Public Class JaldaLiaApp
     Implements IDisposable
-    Private ReadOnly uiThread As Thread
     Private bg As Background
+    Private ReadOnly ended As New ManualResetEventSlim
 
     Public Shared ReadOnly Folder As String = AppDomain.CurrentDomain.BaseDirectory
     Public Shared ReadOnly Clips As String = Path.Combine(Folder, "clips")
+
+    ' One UI thread for every run: WinForms posts async events to the thread it first ran on.
+    Private Shared ReadOnly runs As New Concurrent.BlockingCollection(Of Action)
+    Private Shared ReadOnly uiThread As Thread = StartUiThread()
+
+    Private Shared Function StartUiThread() As Thread
+        Dim t As New Thread(Sub()
+                                For Each run In runs.GetConsumingEnumerable()
+                                    run()
+                                Next
+                            End Sub) With {.IsBackground = True}
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        Return t
+    End Function
 
     ' A fresh start empties the data files first (the shipped header lines stay).
     Public Sub New(Optional fresh As Boolean = True)
@@ -22,13 +37,12 @@ Public Class JaldaLiaApp
             Next
         End If
         Dim ready As New ManualResetEventSlim
-        uiThread = New Thread(Sub()
-                            bg = JaldaLia.My.MyProject.Forms.Background
-                            AddHandler bg.Shown, Sub() ready.Set()
-                            Application.Run(bg)
-                        End Sub)
-        uiThread.SetApartmentState(ApartmentState.STA)
-        uiThread.Start()
+        runs.Add(Sub()
+                     bg = JaldaLia.My.MyProject.Forms.Background
+                     AddHandler bg.Shown, Sub() ready.Set()
+                     Application.Run(bg)
+                     ended.Set()
+                 End Sub)
         If Not ready.Wait(30000) Then Throw New TimeoutException("JaldaLia did not start")
     End Sub
 
@@ -87,6 +101,6 @@ Public Class JaldaLiaApp
             Ui(Sub() JaldaLia.My.MyProject.Forms.fmData.Close())
         Catch ex As Exception
         End Try
-        uiThread.Join(20000)
+        ended.Wait(20000)
     End Sub
 End Class
