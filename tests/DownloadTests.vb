@@ -31,12 +31,12 @@ Public Class DownloadTests
         listener.Start()
         Dim server As New Thread(Sub() Serve(listener, song)) With {.IsBackground = True}
         server.Start()
+        Using New JaldaLiaApp()
+        End Using
         Dim download = Path.Combine(JaldaLiaApp.Folder, "JaldaLia", "Download")
         For Each old In Directory.GetFiles(download)
             File.Delete(old)
         Next
-        Using New JaldaLiaApp()
-        End Using
         File.AppendAllText(Path.Combine(JaldaLiaApp.Folder, "JaldaLia", "Data", "download.jaldaLia"),
                            "Cepat_Penyanyi C_Jawa_Dangdut" & vbTab & "Ready" & vbTab & "http://127.0.0.1:18090/cepat" & vbLf &
                            "Lambat_Penyanyi D_Sunda_Pop" & vbTab & "Ready" & vbTab & "http://127.0.0.1:18090/slow" & vbLf)
