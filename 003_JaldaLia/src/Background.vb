@@ -16,6 +16,9 @@ Public Class Background
     Public WithEvents dwc As New WebClient
     Public donlodInprogress As Boolean = False
     Friend WithEvents pnlBulat As New Panel With {.BackColor = Color.Goldenrod, .Size = New Size(0, 0)}
+    ' Mono under X: a window of opacity 0 still takes the mouse, which on Windows passes through it to Player's
+    ' video panel (whose handlers then stand for fmData's controls). So there fmData hides while it is see-through.
+    Private WithEvents tmrTembus As New Timer With {.Interval = 100}
     Private barisDonlod As DataRow
     Private fileDonlod As String
 
@@ -76,10 +79,15 @@ Public Class Background
 
         If layarnya.jlhLayar = 1 Or baris48 <> "0" Then
             Player.tmrNongol.Start()
+            If Type.GetType("Mono.Runtime") IsNot Nothing Then tmrTembus.Start()
         Else
             fmData.Opacity = 1
         End If
         DesktopShortcut.CreateShortcut()
+    End Sub
+
+    Private Sub tmrTembus_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmrTembus.Tick
+        If fmData.Visible <> (fmData.Opacity > 0) Then fmData.Visible = fmData.Opacity > 0
     End Sub
 
     ''' <summary>Sets fmData's menus and boxes from the config rows.</summary>
