@@ -43,7 +43,7 @@ Public Class JaldaLiaApp
                      Application.Run(bg)
                      ended.Set()
                  End Sub)
-        If Not ready.Wait(30000) Then Throw New TimeoutException("JaldaLia did not start")
+        If Not ready.Wait(30000) OrElse Not WaitFor(Function() JaldaLia.My.MyProject.Forms.fmData.Visible And JaldaLia.My.MyProject.Forms.fmData.Opacity = 1) Then Throw New TimeoutException("JaldaLia did not start")
     End Sub
 
     ' Runs f on the UI thread, where Background, fmData and Player are the program's forms.

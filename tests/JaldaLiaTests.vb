@@ -16,7 +16,7 @@ Public Class JaldaLiaTests
                    End Sub)
             Assert.Equal(2, app.Ui(Function() MyProject.Forms.fmData.dgAll.RowCount))
             Dim row = app.Ui(Function() MyProject.Forms.fmData.dgAll.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(6).Value = two).Index)
-            app.Ui(Sub() JaldaLiaApp.Raise(MyProject.Forms.fmData, "dgAll_CellContentDoubleClick", MyProject.Forms.fmData.dgAll, New DataGridViewCellEventArgs(1, row)))
+            app.Ui(Sub() JaldaLiaApp.Raise(MyProject.Forms.fmData, "grid_CellDoubleClick", MyProject.Forms.fmData.dgAll, New DataGridViewCellEventArgs(1, row)))
             Assert.True(app.WaitFor(Function() MyProject.Forms.Player.playerRun AndAlso MyProject.Forms.Player.nowPlayPath = two))
             Assert.Equal("Song Two - Singer B", app.Ui(Function() MyProject.Forms.fmData.lagiRun(0)(1) & " - " & MyProject.Forms.fmData.lagiRun(0)(2)))
             Assert.Contains(JaldaLiaApp.Mplayers(), Function(commandLine) commandLine.StartsWith("mplayer -wid") And commandLine.EndsWith(two))
@@ -29,7 +29,6 @@ Public Class JaldaLiaTests
         Using app As New JaldaLiaApp()
             app.Ui(Sub()
                        MyProject.Forms.fmData.parseFile(one)
-                       MyProject.Forms.fmData.mnSaveDBonExit.PerformClick()
                        MyProject.Forms.fmData.mnTambahOtomatis.PerformClick()
                        MyProject.Forms.fmData.mnDisableFB.PerformClick()
                        MyProject.Forms.fmData.mnCBBahasa.SelectedIndex = 1
@@ -111,7 +110,8 @@ Public Class JaldaLiaTests
             app.Ui(Sub() MyProject.Forms.fmData.btnRecording.PerformClick())
             Assert.True(app.Ui(Function() MyProject.Forms.fmData.sedangMerekam And MyProject.Forms.Player.pbRecording.Visible))
             Threading.Thread.Sleep(5000)
-            app.Ui(Sub() MyProject.Forms.fmData.btnRecording.PerformClick())
+            ' The song list has faded by now: the singer stops at the red button on the video.
+            app.Ui(Sub() JaldaLiaApp.Raise(MyProject.Forms.Player, "pbRecording_Click", MyProject.Forms.Player.pbRecording, EventArgs.Empty))
             Assert.True(app.WaitFor(Function() MyProject.Forms.Background.cfg.dtJaldaLia.Select("Genre = 'Rekaman'").Length = 1, 60))
             Dim saved = app.Ui(Function() MyProject.Forms.Background.cfg.dtJaldaLia.Select("Genre = 'Rekaman'")(0))
             Assert.Equal("Lagu Satu", saved("Judul").ToString.Substring(0, 9))
@@ -122,6 +122,24 @@ Public Class JaldaLiaTests
             Dim seconds = Double.Parse(info.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Last(), Globalization.CultureInfo.InvariantCulture)
             Assert.InRange(seconds, 4.0, 7.0)
             Assert.Empty(Directory.GetFiles(folder, "*.wav"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WindowsOskOpensAnOnScreenKeyboard()
+        Environment.SetEnvironmentVariable("PATH", Path.GetFullPath(Path.Combine(JaldaLiaApp.Folder, "../../../../stubs/cmd")) & ":" & Environment.GetEnvironmentVariable("PATH"))
+        Using app As New JaldaLiaApp()
+            app.Ui(Sub() MyProject.Forms.fmData.mnWInOsk.PerformClick())
+            Dim found = False
+            For i = 1 To 50
+                Dim pgrep = Process.Start("pgrep", "-x xvkbd")
+                pgrep.WaitForExit()
+                found = pgrep.ExitCode = 0
+                If found Then Exit For
+                Threading.Thread.Sleep(200)
+            Next
+            Process.Start("pkill", "-x xvkbd").WaitForExit()
+            Assert.True(found)
         End Using
     End Sub
 End Class
