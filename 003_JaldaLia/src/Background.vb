@@ -65,7 +65,8 @@ Public Class Background
         tampilan.aturDG()
         tabel.aturCombo()
         isiFilterDownload()
-        For Each tombol In fmData.pnlKibod.Controls.OfType(Of Button).Concat({fmData.btnClear, fmData.btnFilterBahasa, fmData.btnFilterKategori, fmData.btnFilterFolder, fmData.btnDownload, fmData.btnLanguage})
+        ' Buttons whose art is missing get the blank placeholder (hovering flips a button's image).
+        For Each tombol In semuaTombol(fmData)
             If tombol.BackgroundImage Is Nothing Then tombol.BackgroundImage = New Bitmap(My.Resources.Resources.kosong)
         Next
         fmData.cbShowKibod.Checked = cfg.dtConfig.Rows(62)(1).ToString = "1"
@@ -89,6 +90,10 @@ Public Class Background
     Private Sub tmrTembus_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmrTembus.Tick
         If fmData.Visible <> (fmData.Opacity > 0) Then fmData.Visible = fmData.Opacity > 0
     End Sub
+
+    Private Function semuaTombol(ByVal induk As Control) As IEnumerable(Of Button)
+        Return induk.Controls.OfType(Of Button).Concat(induk.Controls.Cast(Of Control).SelectMany(AddressOf semuaTombol))
+    End Function
 
     ''' <summary>Sets fmData's menus and boxes from the config rows.</summary>
     Private Sub sinkronMenu()
