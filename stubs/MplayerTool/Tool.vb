@@ -20,8 +20,9 @@ Module Tool
             ElseIf program = "mplayer" AndAlso i > 0 AndAlso args(i - 1) = "-ao" AndAlso a.StartsWith("dsound") Then
                 a = "pulse,alsa,null,"
             End If
-            ' A Windows path (backslashes) becomes this system's where the file or its folder is here.
-            If a.Contains("\") AndAlso (IO.File.Exists(a.Replace("\"c, "/"c)) OrElse IO.Directory.Exists(IO.Path.GetDirectoryName(a.Replace("\"c, "/"c)))) Then a = a.Replace("\"c, "/"c)
+            ' A Windows path (backslashes) becomes this system's where its folder is here.
+            Dim unix = a.Replace("\"c, "/"c)
+            If unix <> a AndAlso IO.Directory.Exists(IO.Path.GetDirectoryName(unix)) Then a = unix
             argv.Add(a)
         Next
         argv.Add(Nothing)
