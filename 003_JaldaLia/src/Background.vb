@@ -44,7 +44,8 @@ Public Class Background
         ' Single mode: fmData over Player on one screen. Dual mode: Player on the video screen, fmData and
         ' this backdrop on the other.
         Dim baris48 = cfg.dtConfig.Rows(48)(1).ToString
-        If layarnya.jlhLayar = 1 Or baris48 <> "0" Then
+        Dim satuLayar = layarnya.jlhLayar = 1 Or baris48 <> "0"
+        If satuLayar Then
             Dim layar = If(baris48 = "2" And layarnya.jlhLayar > 1, layarnya.sekunder, Screen.PrimaryScreen)
             Bounds = layar.Bounds
             Player.Bounds = layar.Bounds
@@ -78,7 +79,7 @@ Public Class Background
         terapkanLatar()
         cfg.configOK = True
 
-        If layarnya.jlhLayar = 1 Or baris48 <> "0" Then
+        If satuLayar Then
             Player.tmrNongol.Start()
             If Type.GetType("Mono.Runtime") IsNot Nothing Then tmrTembus.Start()
         Else
@@ -140,8 +141,10 @@ Public Class Background
             Case "BG03" : fmData.mnBG03.PerformClick()
             Case Else
                 If File.Exists(latar) Then
-                    Player.BackgroundImage = ScaleImage(Image.FromFile(latar), Player.Height, Player.Width)
-                    BackgroundImage = ScaleImage(Image.FromFile(latar), Height, Width)
+                    Using gambar = Image.FromFile(latar)
+                        Player.BackgroundImage = ScaleImage(gambar, Player.Height, Player.Width)
+                        BackgroundImage = ScaleImage(gambar, Height, Width)
+                    End Using
                     fmData.BackgroundImage = ScaleImage(My.Resources.Resources.BGNA, fmData.Height, fmData.Width)
                 End If
         End Select
