@@ -65,37 +65,108 @@ Public Class JaldaLiaApp
         Return False
     End Function
 
+    ' A mouse move over the video, as the user makes, brings the faded song list back (its buttons act only when shown).
+    Public Sub ShowList()
+        Ui(Sub() Raise(JaldaLia.My.MyProject.Forms.Player.VideoPanel, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 100 + Environment.TickCount Mod 500, 100, 0)))
+        WaitFor(Function() JaldaLia.My.MyProject.Forms.fmData.Visible And JaldaLia.My.MyProject.Forms.fmData.Opacity = 1)
+    End Sub
+
     ' Calls one of a form's own private event handlers.
     Public Shared Sub Raise(form As Object, handler As String, ParamArray args() As Object)
         form.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public).Invoke(form, args)
     End Sub
 
-    ' A short clip with picture and sound, made with ffmpeg.
+    ' A short clip with picture and sound, made with ffmpeg, in a folder for its length.
     Public Shared Function Clip(name As String, Optional seconds As Integer = 20) As String
-        Directory.CreateDirectory(Clips)
-        Dim file = Path.Combine(Clips, name)
+        Directory.CreateDirectory(Path.Combine(Clips, seconds & "s"))
+        Dim file = Path.Combine(Clips, seconds & "s", name)
         If Not IO.File.Exists(file) Then
             Process.Start("ffmpeg", "-v error -f lavfi -i testsrc=d=" & seconds & ":s=320x240:r=10 -f lavfi -i sine=d=" & seconds & " -shortest -y """ & file & """").WaitForExit()
         End If
         Return file
     End Function
 
-    ' The command lines of the running mplayer processes (the tool stand-in becomes mplayer itself).
+    ' The command lines of the mplayer processes that this process started (the tool stand-in becomes mplayer itself).
     Public Shared Function Mplayers() As List(Of String)
-        Dim found As New List(Of String)
+        Return Children("mplayer ").Values.ToList()
+    End Function
+
+    ' The children of this process whose command line starts so, by process id.
+    Public Shared Function Children(start As String) As Dictionary(Of Integer, String)
+        Dim found As New Dictionary(Of Integer, String)
         For Each procDir In Directory.GetDirectories("/proc")
             Try
+                Dim stat = File.ReadAllText(Path.Combine(procDir, "stat"))
                 Dim commandLine = File.ReadAllText(Path.Combine(procDir, "cmdline")).TrimEnd(ChrW(0)).Replace(ChrW(0), " ")
-                If commandLine.StartsWith("mplayer ") Then found.Add(commandLine)
-            Catch ex As IOException
+                If stat.Substring(stat.LastIndexOf(")") + 2).Split(" "c)(1) = Process.GetCurrentProcess().Id.ToString And commandLine.StartsWith(start) Then found(Integer.Parse(Path.GetFileName(procDir))) = commandLine
+            Catch ex As Exception
             End Try
         Next
         Return found
     End Function
 
+    ' Clicks on the UI thread and, while the modal dialog that the click opens runs, answers it.
+    Public Sub Answer(click As Action, answerIt As Action(Of Form))
+        Dim before = Ui(Function() Application.OpenForms.Cast(Of Form).ToList())
+        bg.BeginInvoke(click)
+        Dim dialog As Form = Nothing
+        If Not WaitFor(Function()
+                           dialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible And Not before.Contains(f))
+                           Return dialog IsNot Nothing
+                       End Function) Then Throw New TimeoutException("no dialog")
+        Ui(Sub() answerIt(dialog))
+    End Sub
+
+    ' Presses the dialog's button of that text (a message box's OK, a file dialog's Open or Save).
+    Public Shared Sub Press(dialog As Control, text As String)
+        Controls(dialog).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = text).PerformClick()
+    End Sub
+
+    ' Types the file's path into a file dialog and presses its Open or Save button.
+    Public Shared Sub ChooseFile(dialog As Control, file As String)
+        Controls(dialog).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+        Controls(dialog).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Open" Or b.Text.Replace("&", "") = "Save").PerformClick()
+    End Sub
+
+    ' From now on records the slave commands that Player writes to the playing song's two mplayers (picture and
+    ' transposed sound), and passes them on.
+    Public Function SlaveCommands() As Text.StringBuilder
+        Dim log As New Text.StringBuilder
+        Ui(Sub()
+               Dim inside = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+               For Each song In {"_video", "_audio"}
+                   Dim mplayer = CType(GetType(Player).GetField(song, inside).GetValue(JaldaLia.My.MyProject.Forms.Player), Process)
+                   GetType(Process).GetField("standardInput", inside).SetValue(mplayer, New Recorder(mplayer.StandardInput, log))
+               Next
+           End Sub)
+        Return log
+    End Function
+
+    Private Class Recorder
+        Inherits StreamWriter
+        Private ReadOnly log As Text.StringBuilder
+
+        Public Sub New(input As StreamWriter, log As Text.StringBuilder)
+            MyBase.New(input.BaseStream)
+            AutoFlush = True
+            Me.log = log
+        End Sub
+
+        Public Overrides Sub Write(value As String)
+            log.Append(value)
+            MyBase.Write(value)
+        End Sub
+    End Class
+
+    Private Shared Function Controls(parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(Controls(c)))
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         ' The songs end first, while Player still takes their exit on its own thread.
-        Process.Start("pkill", "-x mplayer").WaitForExit()
+        For Each song In Children("mplayer ").Keys
+            Process.GetProcessById(song).Kill()
+        Next
         Thread.Sleep(500)
         Try
             Ui(Sub() JaldaLia.My.MyProject.Forms.fmData.Close())

@@ -19,7 +19,8 @@ Public Class JaldaLiaTests
             app.Ui(Sub() JaldaLiaApp.Raise(MyProject.Forms.fmData, "grid_CellDoubleClick", MyProject.Forms.fmData.dgAll, New DataGridViewCellEventArgs(1, row)))
             Assert.True(app.WaitFor(Function() MyProject.Forms.Player.playerRun AndAlso MyProject.Forms.Player.nowPlayPath = two))
             Assert.Equal("Song Two - Singer B", app.Ui(Function() MyProject.Forms.fmData.lagiRun(0)(1) & " - " & MyProject.Forms.fmData.lagiRun(0)(2)))
-            Assert.Contains(JaldaLiaApp.Mplayers(), Function(commandLine) commandLine.StartsWith("mplayer -wid") And commandLine.EndsWith(two))
+            ' The tool stand-in becomes mplayer only once it has started.
+            Assert.True(app.WaitFor(Function() JaldaLiaApp.Mplayers().Any(Function(commandLine) commandLine.StartsWith("mplayer -wid") And commandLine.EndsWith(two))))
         End Using
     End Sub
 
@@ -130,16 +131,10 @@ Public Class JaldaLiaTests
         Environment.SetEnvironmentVariable("PATH", Path.GetFullPath(Path.Combine(JaldaLiaApp.Folder, "../../../../stubs/cmd")) & ":" & Environment.GetEnvironmentVariable("PATH"))
         Using app As New JaldaLiaApp()
             app.Ui(Sub() MyProject.Forms.fmData.mnWInOsk.PerformClick())
-            Dim found = False
-            For i = 1 To 50
-                Dim pgrep = Process.Start("pgrep", "-x xvkbd")
-                pgrep.WaitForExit()
-                found = pgrep.ExitCode = 0
-                If found Then Exit For
-                Threading.Thread.Sleep(200)
+            Assert.True(app.WaitFor(Function() JaldaLiaApp.Children("xvkbd").Any(), 10))
+            For Each keyboard In JaldaLiaApp.Children("xvkbd").Keys
+                Process.GetProcessById(keyboard).Kill()
             Next
-            Process.Start("pkill", "-x xvkbd").WaitForExit()
-            Assert.True(found)
         End Using
     End Sub
 End Class

@@ -16,7 +16,7 @@ Public NotInheritable Class AboutBox1
     ''' One handler serves all five labels, so clicking any of them opens the website.
     ''' </summary>
     Private Sub Label5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label5.Click, Label1.Click, Label2.Click, Label3.Click, Label4.Click
-        Process.Start("http://karaoke.example")
+        bukaAlamat("http://karaoke.example")
 
     End Sub
 
@@ -30,7 +30,7 @@ Public NotInheritable Class AboutBox1
     ''' This fires only for clicks on the form's own surface. Clicks on labels are handled above.
     ''' </summary>
     Private Sub AboutBox1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseClick
-        Process.Start("http://karaoke.example")
+        bukaAlamat("http://karaoke.example")
 
     End Sub
 

@@ -29,7 +29,7 @@ Public Class Emailna
 
     Private Sub btnKirim_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnKirim.Click
         Try
-            Process.Start(mailto(tbNama.Text, tbPesan.Text))
+            bukaAlamat(mailto(tbNama.Text, tbPesan.Text))
         Catch ex As Exception
             MsgBox("Tidak ada program e-mail: kirim permintaan ke " & alamat)
         End Try

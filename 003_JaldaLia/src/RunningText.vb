@@ -485,6 +485,7 @@ Public Class RunningText
     End Sub
 
     Private Sub RunningText_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        tembusMouse(Me)
         lblNowPlay.Text = ""
         lblNowPlay.Left = 0
         lblNowPlay.Top = 0

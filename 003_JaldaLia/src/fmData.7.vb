@@ -233,7 +233,7 @@ Partial Public Class fmData
         End If
     End Sub
     Private Sub btnLanguage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLanguage.Click
-        System.Diagnostics.Process.Start("http://youtu.be/wQSeXE6Ghgo")
+        bukaAlamat("http://youtu.be/wQSeXE6Ghgo")
     End Sub
     Private Sub btnDownload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDownload.Click
         ' A Tag of "tampil" means the download grid is showing. Each click swaps the two grids.

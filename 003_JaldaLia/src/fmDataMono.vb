@@ -8,6 +8,22 @@ Partial Public Class fmData
         For Each grid In {dgAll, dgDownload, dgPlayList}
             grid.ReadOnly = grid.EditMode = DataGridViewEditMode.EditProgrammatically
         Next
+        If Type.GetType("Mono.Runtime") Is Nothing Then Return
+        ' Mono binds a grid again when its window is made, for the hidden download grid when it is first shown, and
+        ' that drops the column layout aturDG gave it (seen here): so its window is made now (reading Handle), before aturDG.
+        Dim jendela As IntPtr = dgDownload.Handle
+        Dim views = {Background.cfg.dvJaldaLia, Background.cfg.dvDownload, Background.cfg.dvPlayList}
+        For i = 0 To 2
+            Dim grid = {dgAll, dgDownload, dgPlayList}(i)
+            AddHandler views(i).ListChanged, Sub(s, ev) If ev.ListChangedType <> ComponentModel.ListChangedType.ItemChanged And IsHandleCreated Then BeginInvoke(Sub() grid_DataBindingComplete(grid, ev))
+        Next
+    End Sub
+
+    ' Mono adds a bound grid's rows without RowsAdded, and a sort or a filter first empties the grid (RowsRemoved
+    ' with RowCount 0): so there the row-count handlers run again once the grid holds its view's rows.
+    Private Sub grid_DataBindingComplete(ByVal sender As Object, ByVal e As EventArgs) Handles dgAll.DataBindingComplete, dgDownload.DataBindingComplete, dgPlayList.DataBindingComplete
+        If Type.GetType("Mono.Runtime") Is Nothing Then Return
+        If sender Is dgPlayList Then dgPlayList_RowsAdded(sender, Nothing) Else dgAll_RowsAdded(sender, Nothing)
     End Sub
 
     Private Sub dgAll_EditModeChanged(ByVal sender As Object, ByVal e As EventArgs) Handles dgAll.EditModeChanged
@@ -21,5 +37,45 @@ Partial Public Class fmData
         Else
             dgAll_CellContentDoubleClick(sender, e)
         End If
+    End Sub
+
+    ' Mono keeps the other rows selected when the code selects a row, also where MultiSelect is off (seen here):
+    ' there they are cleared, as on Windows, so that SelectedCells(0) is the row the code just selected.
+    Private Sub grid_SelectionChanged(ByVal sender As Object, ByVal e As EventArgs) Handles dgAll.SelectionChanged, dgDownload.SelectionChanged, dgPlayList.SelectionChanged
+        If Type.GetType("Mono.Runtime") Is Nothing OrElse sender.MultiSelect OrElse sender.SelectedRows.Count < 2 Then Return
+        Dim baru As DataGridViewRow = sender.SelectedRows(0)
+        For Each baris As DataGridViewRow In sender.SelectedRows
+            If baris IsNot baru Then baris.Selected = False
+        Next
+    End Sub
+
+    ' Mono takes a row out of a bound grid and leaves it in the grid's table (seen here), where the code takes queued
+    ' songs out of the playlist through its grid: there the table's row goes too, and the grid is filled again.
+    Private hapusMono As Boolean
+
+    Private Sub dgPlayList_RowsRemoved_Mono(ByVal sender As Object, ByVal e As DataGridViewRowsRemovedEventArgs) Handles dgPlayList.RowsRemoved
+        If Type.GetType("Mono.Runtime") Is Nothing OrElse hapusMono OrElse e.RowCount <> 1 OrElse dgPlayList.RowCount <> Background.cfg.dvPlayList.Count - 1 Then Return
+        hapusMono = True
+        Background.cfg.dvPlayList(e.RowIndex).Delete()
+        CType(BindingContext(Background.cfg.dvPlayList), CurrencyManager).Refresh()
+        hapusMono = False
+    End Sub
+
+    ' Mono's FirstDisplayedScrollingRowIndex only keeps the number it is given and scrolls nothing (seen here): there a
+    ' grid is scrolled to the bar's row through its own scroll bar, as its mouse wheel does.
+    Private Sub scrBarAll_berubah_Mono() Handles scrBarAll.berubah
+        gulirMono(If(dgDownload.Visible, dgDownload, dgAll), scrBarAll.nilainya)
+    End Sub
+
+    Private Sub scrBarPlaylist_berubah_Mono() Handles scrBarPlaylist.berubah
+        gulirMono(dgPlayList, scrBarPlaylist.nilainya)
+    End Sub
+
+    Private Sub gulirMono(ByVal grid As DataGridView, ByVal baris As Integer)
+        If Type.GetType("Mono.Runtime") Is Nothing Or baris >= grid.RowCount Then Return
+        Dim bar As ScrollBar = GetType(DataGridView).GetProperty("VerticalScrollBar", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(grid, Nothing)
+        grid.FirstDisplayedScrollingRowIndex = baris
+        bar.Value = Math.Min(bar.Maximum, baris * grid.RowTemplate.Height)
+        GetType(DataGridView).GetMethod("OnVScrollBarScroll", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {bar, New ScrollEventArgs(ScrollEventType.ThumbPosition, bar.Value)})
     End Sub
 End Class

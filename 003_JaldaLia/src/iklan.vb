@@ -143,6 +143,7 @@ Public Class iklan
     End Sub
 
     Private Sub iklan_Shown(sender As Object, e As System.EventArgs) Handles MyBase.Shown
+        tembusMouse(Me)
         Me.Left = Player.Left
         Me.Top = 200
         Me.Width = Player.Width
