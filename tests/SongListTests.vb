@@ -36,6 +36,10 @@ Public Class SongListTests
                                End Function)
             Assert.Equal(28, shown.Last())
             Assert.True(shown.First() > 20)
+            ' The wheel takes the list back up, and the bar with it.
+            app.Ui(Sub() JaldaLiaApp.Raise(MyProject.Forms.fmData.dgAll, "OnMouseWheel", New MouseEventArgs(MouseButtons.None, 0, 10, 10, 120 * 10)))
+            Assert.Equal(app.Ui(Function() MyProject.Forms.fmData.dgAll.HitTest(10, MyProject.Forms.fmData.dgAll.ColumnHeadersHeight + 1).RowIndex), app.Ui(Function() MyProject.Forms.fmData.scrBarAll.nilainya))
+            Assert.True(app.Ui(Function() MyProject.Forms.fmData.scrBarAll.nilainya) < shown.First())
 
             ' A song plays, so the two queued after it wait in the playlist.
             app.Ui(Sub() MyProject.Forms.Background.cfg.dtPlayList.Rows.Add("Lagu 01", Songs(1)(0)))

@@ -62,7 +62,8 @@ Partial Public Class fmData
     End Sub
 
     ' Mono's FirstDisplayedScrollingRowIndex only keeps the number it is given and scrolls nothing (seen here): there a
-    ' grid is scrolled to the bar's row through its own scroll bar, as its mouse wheel does.
+    ' grid is scrolled to the bar's row through its own scroll bar, as its mouse wheel does; and after the wheel the
+    ' row the grid shows first is written back, so that dgAll_Scroll puts the bar where the list is.
     Private Sub scrBarAll_berubah_Mono() Handles scrBarAll.berubah
         gulirMono(If(dgDownload.Visible, dgDownload, dgAll), scrBarAll.nilainya)
     End Sub
@@ -75,7 +76,13 @@ Partial Public Class fmData
         If Type.GetType("Mono.Runtime") Is Nothing Or baris >= grid.RowCount Then Return
         Dim bar As ScrollBar = GetType(DataGridView).GetProperty("VerticalScrollBar", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(grid, Nothing)
         grid.FirstDisplayedScrollingRowIndex = baris
-        bar.Value = Math.Min(bar.Maximum, baris * grid.RowTemplate.Height)
-        GetType(DataGridView).GetMethod("OnVScrollBarScroll", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {bar, New ScrollEventArgs(ScrollEventType.ThumbPosition, bar.Value)})
+        bar.Value = Math.Max(0, Math.Min(bar.Maximum - bar.LargeChange + 1, baris * grid.RowTemplate.Height))
+        GetType(DataGridView).GetMethod("OnVScrollBarScroll", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {bar, New ScrollEventArgs(ScrollEventType.ThumbTrack, bar.Value)})
+    End Sub
+
+    Private Sub dgAll_Scroll_Mono(ByVal sender As Object, ByVal e As ScrollEventArgs) Handles dgAll.Scroll, dgDownload.Scroll
+        If Type.GetType("Mono.Runtime") Is Nothing Or e.Type = ScrollEventType.ThumbTrack Then Return
+        sender.FirstDisplayedScrollingRowIndex = GetType(DataGridView).GetField("first_row_index", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(sender)
+        dgAll_Scroll(sender, e)
     End Sub
 End Class
