@@ -105,6 +105,17 @@ Public Class JaldaLiaApp
         Return found
     End Function
 
+    ' Ends the children of this process whose command line starts so.
+    Public Shared Sub EndChildren(start As String)
+        For Each child In Children(start).Keys
+            Try
+                Process.GetProcessById(child).Kill()
+            Catch ex As Exception
+                ' It had ended already.
+            End Try
+        Next
+    End Sub
+
     ' Clicks on the UI thread and, while the modal dialog that the click opens runs, answers it.
     Public Sub Answer(click As Action, answerIt As Action(Of Form))
         Dim before = Ui(Function() Application.OpenForms.Cast(Of Form).ToList())
@@ -164,9 +175,7 @@ Public Class JaldaLiaApp
 
     Public Sub Dispose() Implements IDisposable.Dispose
         ' The songs end first, while Player still takes their exit on its own thread.
-        For Each song In Children("mplayer ").Keys
-            Process.GetProcessById(song).Kill()
-        Next
+        EndChildren("mplayer ")
         Thread.Sleep(500)
         Try
             Ui(Sub() JaldaLia.My.MyProject.Forms.fmData.Close())

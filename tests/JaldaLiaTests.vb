@@ -131,10 +131,9 @@ Public Class JaldaLiaTests
         Environment.SetEnvironmentVariable("PATH", Path.GetFullPath(Path.Combine(JaldaLiaApp.Folder, "../../../../stubs/cmd")) & ":" & Environment.GetEnvironmentVariable("PATH"))
         Using app As New JaldaLiaApp()
             app.Ui(Sub() MyProject.Forms.fmData.mnWInOsk.PerformClick())
-            Assert.True(app.WaitFor(Function() JaldaLiaApp.Children("xvkbd").Any(), 10))
-            For Each keyboard In JaldaLiaApp.Children("xvkbd").Keys
-                Process.GetProcessById(keyboard).Kill()
-            Next
+            Dim found = app.WaitFor(Function() JaldaLiaApp.Children("xvkbd").Any(), 10)
+            JaldaLiaApp.EndChildren("xvkbd")
+            Assert.True(found)
         End Using
     End Sub
 End Class
