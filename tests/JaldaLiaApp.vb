@@ -125,7 +125,8 @@ Public Class JaldaLiaApp
                            dialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible And Not before.Contains(f))
                            Return dialog IsNot Nothing
                        End Function) Then Throw New TimeoutException("no dialog")
-        Ui(Sub() answerIt(dialog))
+        bg.BeginInvoke(answerIt, dialog)
+        If Not WaitFor(Function() Not dialog.Visible) Then Throw New TimeoutException("the dialog stayed open")
     End Sub
 
     ' Presses the dialog's button of that text (a message box's OK, a file dialog's Open or Save).
@@ -134,7 +135,10 @@ Public Class JaldaLiaApp
     End Sub
 
     ' Types the file's path into a file dialog and presses its Open or Save button.
+    ' Mono's file dialog starts in the Desktop folder unless it remembers another, and refuses a typed path while
+    ' that folder is missing (a fresh machine's root has none).
     Public Shared Sub ChooseFile(dialog As Control, file As String)
+        Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.Desktop))
         Controls(dialog).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
         Controls(dialog).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Open" Or b.Text.Replace("&", "") = "Save").PerformClick()
     End Sub
