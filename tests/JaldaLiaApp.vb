@@ -2,6 +2,10 @@ Imports System.IO
 Imports System.Threading
 Imports System.Windows.Forms
 Imports JaldaLia
+Imports Xunit
+
+' One test at a time: the program's tests end this process's mplayer children, and the tool test's mplayer is one.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ' Runs JaldaLia in this process as its start does (main form Background) on a UI thread of its own, whose
 ' default forms are the program's. Application.StartupPath is this folder (the runner is copied here), so
@@ -125,6 +129,9 @@ Public Class JaldaLiaApp
                            dialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible And Not before.Contains(f))
                            Return dialog IsNot Nothing
                        End Function) Then Throw New TimeoutException("no dialog")
+        ' A moment, as a user takes: Mono's file dialog makes thumbnails of the folder's pictures on a thread of its
+        ' own, and an Open pressed before they are made waits for that thread while it waits for the dialog.
+        Thread.Sleep(1000)
         bg.BeginInvoke(answerIt, dialog)
         If Not WaitFor(Function() Not dialog.Visible) Then Throw New TimeoutException("the dialog stayed open")
     End Sub
