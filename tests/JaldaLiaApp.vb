@@ -97,12 +97,12 @@ Public Class JaldaLiaApp
 
     ' The children of this process whose command line starts so, by process id.
     Public Shared Function Children(start As String) As Dictionary(Of Integer, String)
-        Dim found As New Dictionary(Of Integer, String)
+        Dim found As New Dictionary(Of Integer, String), self = Process.GetCurrentProcess().Id.ToString
         For Each procDir In Directory.GetDirectories("/proc")
             Try
                 Dim stat = File.ReadAllText(Path.Combine(procDir, "stat"))
                 Dim commandLine = File.ReadAllText(Path.Combine(procDir, "cmdline")).TrimEnd(ChrW(0)).Replace(ChrW(0), " ")
-                If stat.Substring(stat.LastIndexOf(")") + 2).Split(" "c)(1) = Process.GetCurrentProcess().Id.ToString And commandLine.StartsWith(start) Then found(Integer.Parse(Path.GetFileName(procDir))) = commandLine
+                If stat.Substring(stat.LastIndexOf(")") + 2).Split(" "c)(1) = self And commandLine.StartsWith(start) Then found(Integer.Parse(Path.GetFileName(procDir))) = commandLine
             Catch ex As Exception
             End Try
         Next

@@ -81,7 +81,7 @@ Public Class Background
 
         If satuLayar Then
             Player.tmrNongol.Start()
-            If Type.GetType("Mono.Runtime") IsNot Nothing Then tmrTembus.Start()
+            If diMono Then tmrTembus.Start()
         Else
             fmData.Opacity = 1
         End If

@@ -5,16 +5,17 @@
 Partial Public Class fmData
 
     Private Sub fmData_Load_Mono(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        For Each grid In {dgAll, dgDownload, dgPlayList}
+        Dim grids = {dgAll, dgDownload, dgPlayList}
+        For Each grid In grids
             grid.ReadOnly = grid.EditMode = DataGridViewEditMode.EditProgrammatically
         Next
-        If Type.GetType("Mono.Runtime") Is Nothing Then Return
+        If Not diMono Then Return
         ' Mono binds a grid again when its window is made, for the hidden download grid when it is first shown, and
         ' that drops the column layout aturDG gave it (seen here): so its window is made now (reading Handle), before aturDG.
         Dim jendela As IntPtr = dgDownload.Handle
         Dim views = {Background.cfg.dvJaldaLia, Background.cfg.dvDownload, Background.cfg.dvPlayList}
         For i = 0 To 2
-            Dim grid = {dgAll, dgDownload, dgPlayList}(i)
+            Dim grid = grids(i)
             AddHandler views(i).ListChanged, Sub(s, ev) If ev.ListChangedType <> ComponentModel.ListChangedType.ItemChanged And IsHandleCreated Then BeginInvoke(Sub() grid_DataBindingComplete(grid, ev))
         Next
     End Sub
@@ -22,7 +23,7 @@ Partial Public Class fmData
     ' Mono adds a bound grid's rows without RowsAdded, and a sort or a filter first empties the grid (RowsRemoved
     ' with RowCount 0): so there the row-count handlers run again once the grid holds its view's rows.
     Private Sub grid_DataBindingComplete(ByVal sender As Object, ByVal e As EventArgs) Handles dgAll.DataBindingComplete, dgDownload.DataBindingComplete, dgPlayList.DataBindingComplete
-        If Type.GetType("Mono.Runtime") Is Nothing Then Return
+        If Not diMono Then Return
         If sender Is dgPlayList Then dgPlayList_RowsAdded(sender, Nothing) Else dgAll_RowsAdded(sender, Nothing)
     End Sub
 
@@ -31,7 +32,7 @@ Partial Public Class fmData
     End Sub
 
     Private Sub grid_CellDoubleClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles dgAll.CellDoubleClick, dgDownload.CellDoubleClick, dgPlayList.CellDoubleClick
-        If Type.GetType("Mono.Runtime") Is Nothing Then Return
+        If Not diMono Then Return
         If sender Is dgPlayList Then
             dgPlayList_CellContentDoubleClick(sender, e)
         Else
@@ -42,7 +43,7 @@ Partial Public Class fmData
     ' Mono keeps the other rows selected when the code selects a row, also where MultiSelect is off (seen here):
     ' there they are cleared, as on Windows, so that SelectedCells(0) is the row the code just selected.
     Private Sub grid_SelectionChanged(ByVal sender As Object, ByVal e As EventArgs) Handles dgAll.SelectionChanged, dgDownload.SelectionChanged, dgPlayList.SelectionChanged
-        If Type.GetType("Mono.Runtime") Is Nothing OrElse sender.MultiSelect OrElse sender.SelectedRows.Count < 2 Then Return
+        If Not diMono OrElse sender.MultiSelect OrElse sender.SelectedRows.Count < 2 Then Return
         Dim baru As DataGridViewRow = sender.SelectedRows(0)
         For Each baris As DataGridViewRow In sender.SelectedRows
             If baris IsNot baru Then baris.Selected = False
@@ -54,7 +55,7 @@ Partial Public Class fmData
     Private hapusMono As Boolean
 
     Private Sub dgPlayList_RowsRemoved_Mono(ByVal sender As Object, ByVal e As DataGridViewRowsRemovedEventArgs) Handles dgPlayList.RowsRemoved
-        If Type.GetType("Mono.Runtime") Is Nothing OrElse hapusMono OrElse e.RowCount <> 1 OrElse dgPlayList.RowCount <> Background.cfg.dvPlayList.Count - 1 Then Return
+        If Not diMono OrElse hapusMono OrElse e.RowCount <> 1 OrElse dgPlayList.RowCount <> Background.cfg.dvPlayList.Count - 1 Then Return
         hapusMono = True
         Background.cfg.dvPlayList(e.RowIndex).Delete()
         CType(BindingContext(Background.cfg.dvPlayList), CurrencyManager).Refresh()
@@ -73,7 +74,7 @@ Partial Public Class fmData
     End Sub
 
     Private Sub gulirMono(ByVal grid As DataGridView, ByVal baris As Integer)
-        If Type.GetType("Mono.Runtime") Is Nothing Or baris >= grid.RowCount Then Return
+        If Not diMono Or baris >= grid.RowCount Then Return
         Dim bar As ScrollBar = GetType(DataGridView).GetProperty("VerticalScrollBar", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(grid, Nothing)
         grid.FirstDisplayedScrollingRowIndex = baris
         bar.Value = Math.Max(0, Math.Min(bar.Maximum - bar.LargeChange + 1, baris * grid.RowTemplate.Height))
@@ -81,7 +82,7 @@ Partial Public Class fmData
     End Sub
 
     Private Sub dgAll_Scroll_Mono(ByVal sender As Object, ByVal e As ScrollEventArgs) Handles dgAll.Scroll, dgDownload.Scroll
-        If Type.GetType("Mono.Runtime") Is Nothing Or e.Type = ScrollEventType.ThumbTrack Then Return
+        If Not diMono Or e.Type = ScrollEventType.ThumbTrack Then Return
         sender.FirstDisplayedScrollingRowIndex = GetType(DataGridView).GetField("first_row_index", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(sender)
         dgAll_Scroll(sender, e)
     End Sub
