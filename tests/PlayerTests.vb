@@ -11,6 +11,16 @@ Public Class PlayerTests
         JaldaLiaApp.Raise(control, handler, New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
     End Sub
 
+    ' A real click (xdotool) in the middle of the control, or of the grid's row.
+    Private Shared Sub Click(control As Control, Optional row As Integer = -1)
+        Dim spot = CType(control.Invoke(New Func(Of Drawing.Point)(Function()
+                                                                       Dim area = If(row < 0, control.ClientRectangle, CType(control, DataGridView).GetRowDisplayRectangle(row, False))
+                                                                       Return control.PointToScreen(New Drawing.Point(area.X + area.Width \ 2, area.Y + area.Height \ 2))
+                                                                   End Function)), Drawing.Point)
+        Process.Start("xdotool", "mousemove " & spot.X & " " & spot.Y & " click 1").WaitForExit()
+        Threading.Thread.Sleep(500)
+    End Sub
+
     <Fact>
     Public Sub TransportKnobsAndVocalRemoverReachTheSong()
         Dim one = JaldaLiaApp.Clip("Lagu Satu_Penyanyi A_Indonesia_Pop.mp4", 60), two = JaldaLiaApp.Clip("Song Two_Singer B_English_Rock.avi")
@@ -80,22 +90,21 @@ Public Class PlayerTests
             app.Ui(Sub() fm.btnPreview.PerformClick())
             Assert.True(app.WaitFor(Function() Not JaldaLiaApp.Mplayers().Any()))
 
+            ' A click on an effect's name plays its file, one whose file is missing nothing; the effect button closes the list.
             app.Ui(Sub()
+                       MyProject.Forms.Background.cfg.dtSoundEffect.Rows.Add("Hilang", Path.Combine(JaldaLiaApp.Folder, "hilang.wav"))
                        MyProject.Forms.Background.cfg.dtSoundEffect.Rows.Add("Tepuk Tangan", effect)
-                       fm.btnEffect.PerformClick()
                    End Sub)
+            app.ShowList()
+            Click(fm.btnEffect)
             Assert.True(app.WaitFor(Function() MyProject.Forms.SoundEffect.Visible))
-            app.Ui(Sub()
-                       Dim grid = MyProject.Forms.SoundEffect.dgSoundEffect
-                       grid.CurrentCell = grid.Item(0, 0)
-                       JaldaLiaApp.Raise(grid, "OnCellClick", New DataGridViewCellEventArgs(0, 0))
-                   End Sub)
+            Dim grid = app.Ui(Function() MyProject.Forms.SoundEffect.dgSoundEffect)
+            Click(grid, 1)
             Assert.True(app.WaitFor(Function() JaldaLiaApp.Mplayers().Any(Function(c) c.Contains(" -vo null ") And c.EndsWith(effect))))
-            ' A click elsewhere closes the sound-effect window.
-            app.Ui(Sub()
-                       fm.Activate()
-                       fm.tbSearch.Focus()
-                   End Sub)
+            Dim playing = JaldaLiaApp.Children("mplayer ")
+            Click(grid, 0)
+            Assert.Equal(playing, JaldaLiaApp.Children("mplayer "))
+            Click(fm.btnEffect)
             Assert.True(app.WaitFor(Function() Not MyProject.Forms.SoundEffect.Visible And Not JaldaLiaApp.Mplayers().Any()))
         End Using
     End Sub

@@ -53,16 +53,44 @@ Public Class SongListTests
     End Sub
 
     <Fact>
-    Public Sub TheDownloadViewShowsTitleAndStatusOnly()
+    Public Sub TheDownloadViewShowsTitleAndStatusOnly_NewEntryGivesTheBarBackToTheSongs()
         Using New JaldaLiaApp()
         End Using
         File.AppendAllText(Path.Combine(JaldaLiaApp.Folder, "JaldaLia", "Data", "download.jaldaLia"), "Cepat_Penyanyi C_Jawa_Dangdut" & vbTab & "Ready" & vbTab & "http://127.0.0.1:18090/cepat" & vbLf)
         Using app As New JaldaLiaApp(fresh:=False)
+            app.Ui(Sub()
+                       Songs(8).ForEach(AddressOf MyProject.Forms.fmData.parseFile)
+                       MyProject.Forms.fmData.btnNewEntry.PerformClick()
+                   End Sub)
             app.Ui(Sub() MyProject.Forms.fmData.btnDownload.PerformClick())
             Dim grid = app.Ui(Function() MyProject.Forms.fmData.dgDownload)
             Assert.True(app.Ui(Function() grid.Visible And Not grid.Columns(2).Visible))
             Assert.Equal(app.Ui(Function() {CInt(0.65 * grid.Width - 10), CInt(0.35 * grid.Width - 10)}), app.Ui(Function() {grid.Columns(0).Width, grid.Columns(1).Width}))
             Assert.Equal("JUDUL (1)", app.Ui(Function() grid.Columns(0).HeaderText))
+            ' NEW ENTRY, already the list's sort, shows the songs again, and the bar reaches their last row.
+            app.Ui(Sub() MyProject.Forms.fmData.btnNewEntry.PerformClick())
+            Assert.Equal(7, app.Ui(Function() MyProject.Forms.fmData.scrBarAll.maksimum))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ADoubleClickOnTheVideoUnderTheFadedListPlaysTheSongOfThatRow()
+        Dim songs = SongListTests.Songs(6)
+        Using app As New JaldaLiaApp()
+            app.Ui(Sub() songs.ForEach(AddressOf MyProject.Forms.fmData.parseFile))
+            Dim target = app.Ui(Function()
+                                    Dim grid = MyProject.Forms.fmData.dgAll
+                                    Return Tuple.Create(grid.Item(6, 1).Value.ToString, grid.PointToScreen(Center(grid.GetRowDisplayRectangle(1, False))))
+                                End Function)
+            ' The pointer rests on the second row until the list has faded for good (the first fade may bring it back
+            ' once, as the video takes the resting pointer), then double-clicks there.
+            Process.Start("xdotool", "mousemove " & target.Item2.X & " " & target.Item2.Y).WaitForExit()
+            For Each pause In {1000, 500}
+                Assert.True(app.WaitFor(Function() MyProject.Forms.fmData.Opacity = 0))
+                Threading.Thread.Sleep(pause)
+            Next
+            Process.Start("xdotool", "click --repeat 2 --delay 80 1").WaitForExit()
+            Assert.True(app.WaitFor(Function() MyProject.Forms.Player.nowPlayPath = target.Item1 And MyProject.Forms.Player.playerRun))
         End Using
     End Sub
 
@@ -82,7 +110,7 @@ Public Class SongListTests
                                     Return Tuple.Create(grid.Item(6, row).Value.ToString, grid.PointToScreen(Center(grid.GetRowDisplayRectangle(row, False))))
                                 End Function)
             Process.Start("xdotool", "mousemove " & target.Item2.X - 3 & " " & target.Item2.Y).WaitForExit()
-            Assert.True(app.WaitFor(Function() MyProject.Forms.fmData.Visible))
+            Assert.True(app.WaitFor(Function() MyProject.Forms.fmData.Opacity = 1))
             Process.Start("xdotool", "mousemove " & target.Item2.X & " " & target.Item2.Y & " click --repeat 2 --delay 80 1").WaitForExit()
             Assert.True(app.WaitFor(Function() MyProject.Forms.Background.cfg.dtPlayList.Rows.Cast(Of DataRow).Any(Function(r) r(1).ToString = target.Item1)))
         End Using

@@ -17,8 +17,10 @@ Public Class Background
     Public donlodInprogress As Boolean = False
     Friend WithEvents pnlBulat As New Panel With {.BackColor = Color.Goldenrod, .Size = New Size(0, 0)}
     ' Mono under X: a window of opacity 0 still takes the mouse, which on Windows passes through it to Player's
-    ' video panel (whose handlers then stand for fmData's controls). So there fmData hides while it is see-through.
+    ' video panel (whose handlers then stand for fmData's controls). So there fmData lets the mouse through while it
+    ' is see-through; it stays visible, as its grids' Visible, which those handlers read, must say True.
     Private WithEvents tmrTembus As New Timer With {.Interval = 100}
+    Private fmDataTembus As Boolean
     Private barisDonlod As DataRow
     Private fileDonlod As String
 
@@ -89,7 +91,10 @@ Public Class Background
     End Sub
 
     Private Sub tmrTembus_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmrTembus.Tick
-        If fmData.Visible <> (fmData.Opacity > 0) Then fmData.Visible = fmData.Opacity > 0
+        If fmDataTembus = (fmData.Opacity > 0) Then
+            fmDataTembus = Not fmDataTembus
+            tembusMouse(fmData, fmDataTembus)
+        End If
     End Sub
 
     Private Function semuaTombol(ByVal induk As Control) As IEnumerable(Of Button)

@@ -39,6 +39,9 @@ Public Class SoundEffect
         End If
     End Sub
     Private Sub dgSoundEffect_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgSoundEffect.LostFocus
+        ' Mono takes the focus from the grid while Close disposes the form, and the Close here ran again until the
+        ' stack overflowed (seen here, when the effect button closed the list).
+        If diMono And Disposing Then Return
         Me.Close()
     End Sub
     Private Sub dgSoundEffect_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgSoundEffect.MouseMove
@@ -68,6 +71,11 @@ Public Class SoundEffect
         End If
         pnlAudioEffect.BackgroundImage = Background.ScaleImage(My.Resources.Resources.soundeffectBG, pnlAudioEffect.Height, pnlAudioEffect.Width)
         pnlDGPLSelect.BackgroundImage = My.Resources.Resources.kosong
+        ' On Mono the disabled highlight took the click meant for the grid beneath it, and a click on the grid began
+        ' editing the name, which ended the program once the list had been opened again (both seen here). There the
+        ' highlight lets the mouse through and the grid, which only the program fills, is read-only.
+        tembusMouse(pnlDGPLSelect)
+        If diMono Then dgSoundEffect.ReadOnly = True
         ' Example: a 1280x720 main form gives a 320x360 pop-up placed directly above the effect
         ' button.
         Me.Width = fmData.Width / 4

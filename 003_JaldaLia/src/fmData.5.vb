@@ -269,7 +269,7 @@ Partial Public Class fmData
         ElseIf sender Is btnRecentPlay Then
             dgAll.Sort(dgAll.Columns("LastPlay"), ComponentModel.ListSortDirection.Descending)
         End If
-        dgAll.Visible = True
+        dgAll.Visible = True : scrBarAll.maksimum = dgAll.RowCount - 1
         dgDownload.Visible = False
         btnDownload.Tag = ""
         btnDownload.ForeColor = Color.White
