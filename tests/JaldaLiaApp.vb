@@ -90,6 +90,11 @@ Public Class JaldaLiaApp
         Return file
     End Function
 
+    ' The middle of a control's area, such as a grid row's.
+    Public Shared Function Center(r As Drawing.Rectangle) As Drawing.Point
+        Return New Drawing.Point(r.X + r.Width \ 2, r.Y + r.Height \ 2)
+    End Function
+
     ' The command lines of the mplayer processes that this process started (the tool stand-in becomes mplayer itself).
     Public Shared Function Mplayers() As List(Of String)
         Return Children("mplayer ").Values.ToList()

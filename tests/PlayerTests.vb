@@ -15,7 +15,7 @@ Public Class PlayerTests
     Private Shared Sub Click(control As Control, Optional row As Integer = -1)
         Dim spot = CType(control.Invoke(New Func(Of Drawing.Point)(Function()
                                                                        Dim area = If(row < 0, control.ClientRectangle, CType(control, DataGridView).GetRowDisplayRectangle(row, False))
-                                                                       Return control.PointToScreen(New Drawing.Point(area.X + area.Width \ 2, area.Y + area.Height \ 2))
+                                                                       Return control.PointToScreen(JaldaLiaApp.Center(area))
                                                                    End Function)), Drawing.Point)
         Process.Start("xdotool", "mousemove " & spot.X & " " & spot.Y & " click 1").WaitForExit()
         Threading.Thread.Sleep(500)

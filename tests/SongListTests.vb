@@ -80,7 +80,7 @@ Public Class SongListTests
             app.Ui(Sub() songs.ForEach(AddressOf MyProject.Forms.fmData.parseFile))
             Dim target = app.Ui(Function()
                                     Dim grid = MyProject.Forms.fmData.dgAll
-                                    Return Tuple.Create(grid.Item(6, 1).Value.ToString, grid.PointToScreen(Center(grid.GetRowDisplayRectangle(1, False))))
+                                    Return Tuple.Create(grid.Item(6, 1).Value.ToString, grid.PointToScreen(JaldaLiaApp.Center(grid.GetRowDisplayRectangle(1, False))))
                                 End Function)
             ' The pointer rests on the second row until the list has faded for good (the first fade may bring it back
             ' once, as the video takes the resting pointer), then double-clicks there.
@@ -106,8 +106,8 @@ Public Class SongListTests
             ' The row whose middle lies under the notice, in screen pixels.
             Dim target = app.Ui(Function()
                                     Dim grid = MyProject.Forms.fmData.dgAll, notice = MyProject.Forms.iklan.Bounds
-                                    Dim row = Enumerable.Range(0, grid.DisplayedRowCount(False)).First(Function(i) notice.Contains(grid.PointToScreen(Center(grid.GetRowDisplayRectangle(i, False)))))
-                                    Return Tuple.Create(grid.Item(6, row).Value.ToString, grid.PointToScreen(Center(grid.GetRowDisplayRectangle(row, False))))
+                                    Dim row = Enumerable.Range(0, grid.DisplayedRowCount(False)).First(Function(i) notice.Contains(grid.PointToScreen(JaldaLiaApp.Center(grid.GetRowDisplayRectangle(i, False)))))
+                                    Return Tuple.Create(grid.Item(6, row).Value.ToString, grid.PointToScreen(JaldaLiaApp.Center(grid.GetRowDisplayRectangle(row, False))))
                                 End Function)
             Process.Start("xdotool", "mousemove " & target.Item2.X - 3 & " " & target.Item2.Y).WaitForExit()
             Assert.True(app.WaitFor(Function() MyProject.Forms.fmData.Opacity = 1))
@@ -115,10 +115,6 @@ Public Class SongListTests
             Assert.True(app.WaitFor(Function() MyProject.Forms.Background.cfg.dtPlayList.Rows.Cast(Of DataRow).Any(Function(r) r(1).ToString = target.Item1)))
         End Using
     End Sub
-
-    Private Shared Function Center(r As Drawing.Rectangle) As Drawing.Point
-        Return New Drawing.Point(r.X + r.Width \ 2, r.Y + r.Height \ 2)
-    End Function
 
     Private Shared Function Queue(app As JaldaLiaApp) As String()
         Return app.Ui(Function() MyProject.Forms.fmData.dgPlayList.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value.ToString).ToArray())
