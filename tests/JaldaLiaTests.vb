@@ -9,12 +9,23 @@ Public Class JaldaLiaTests
     <Fact>
     Public Sub AddedSongsAreListed_DoubleClickQueuesOne_PlayerPlaysIt()
         Dim one = JaldaLiaApp.Clip("Lagu Satu_Penyanyi A_Indonesia_Pop.mp4"), two = JaldaLiaApp.Clip("Song Two_Singer B_English_Rock.avi")
+        Dim three = JaldaLiaApp.Clip("Lagu Tiga,Penyanyi C.mp4"), broken = Path.Combine(JaldaLiaApp.Folder, "JaldaLia", "Temp", "dorreza.lvf")
+        ' The shared copy of a .lvf song can't be written (a folder stands in its place).
+        Directory.CreateDirectory(broken)
+        File.Copy(one, Path.ChangeExtension(three, ".lvf"), True)
         Using app As New JaldaLiaApp()
             app.Ui(Sub()
                        MyProject.Forms.fmData.parseFile(one)
                        MyProject.Forms.fmData.parseFile(two)
+                       MyProject.Forms.fmData.parseFile(three)
                    End Sub)
-            Assert.Equal(2, app.Ui(Function() MyProject.Forms.fmData.dgAll.RowCount))
+            Assert.Equal(3, app.Ui(Function() MyProject.Forms.fmData.dgAll.RowCount))
+            ' A name split by commas gives the singer.
+            Assert.Equal("Penyanyi C", app.Ui(Function() MyProject.Forms.Background.cfg.dtJaldaLia.Select("Judul = 'Lagu Tiga'")(0)("Penyanyi")))
+            ' The .lvf song that can't be played leaves the queue going.
+            app.Ui(Sub() MyProject.Forms.Background.cfg.dtPlayList.Rows.Add("Rusak", Path.ChangeExtension(three, ".lvf")))
+            Assert.True(app.WaitFor(Function() MyProject.Forms.Player.nowPlayPath = Path.ChangeExtension(three, ".lvf") And Not MyProject.Forms.Player.playerRun))
+            Directory.Delete(broken)
             Dim row = app.Ui(Function() MyProject.Forms.fmData.dgAll.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(6).Value = two).Index)
             app.Ui(Sub() JaldaLiaApp.Raise(MyProject.Forms.fmData, "grid_CellDoubleClick", MyProject.Forms.fmData.dgAll, New DataGridViewCellEventArgs(1, row)))
             Assert.True(app.WaitFor(Function() MyProject.Forms.Player.playerRun AndAlso MyProject.Forms.Player.nowPlayPath = two))
@@ -50,6 +61,9 @@ Public Class JaldaLiaTests
                        MyProject.Forms.fmData.parseFile(JaldaLiaApp.Clip("Song Two_Singer B_English_Rock.avi"))
                    End Sub)
             app.Ui(Sub() MyProject.Forms.fmData.tbSearch.Text = "singer")
+            Assert.Equal(1, app.Ui(Function() MyProject.Forms.fmData.dgAll.RowCount))
+            ' A typed "*" is no wildcard.
+            app.Ui(Sub() MyProject.Forms.fmData.tbSearch.Text = "sin*ger")
             Assert.Equal(1, app.Ui(Function() MyProject.Forms.fmData.dgAll.RowCount))
             app.Ui(Sub()
                        MyProject.Forms.fmData.tbSearch.Text = ""

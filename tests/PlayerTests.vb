@@ -60,7 +60,8 @@ Public Class PlayerTests
             Next
             Assert.True(heard("pausing_keep_force set_property volume 50"))
             Assert.True(heard("pausing_keep_force set_property balance " & app.Ui(Function() fm.spinBalance.kembalian)) And app.Ui(Function() player.balance < 0))
-            Assert.True(app.Ui(Function() player.transposeMode And player.transpose > 0) And heard("pausing_keep_force set_property speed " & 1.0594630943592953 ^ app.Ui(Function() player.transpose)))
+            ' The right of the transpose knob (-6 to 5) is 225 of its 270 degrees: 9 steps up from -6.
+            Assert.True(app.Ui(Function() player.transposeMode And player.transpose = 3) And heard("pausing_keep_force set_property speed " & 1.0594630943592953 ^ app.Ui(Function() player.transpose)))
             app.Ui(Sub() JaldaLiaApp.Raise(fm.spinTranspose, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)))
             Assert.False(app.Ui(Function() player.transposeMode))
 
@@ -167,6 +168,18 @@ Public Class PlayerTests
             Assert.False(app.Ui(Function() fm.mnUtama.Visible))
             app.Ui(Sub()
                        fm.tbSearch.Text = "Langit"
+                       fm.btnAdmin.PerformClick()
+                   End Sub)
+            Assert.True(app.Ui(Function() fm.mnUtama.Visible))
+            ' The password is the setting in config row 19.
+            app.Ui(Sub()
+                       fm.mnUtama.Close()
+                       MyProject.Forms.Background.cfg.dtConfig.Rows(19)(1) = "Rahasia"
+                       fm.btnAdmin.PerformClick()
+                   End Sub)
+            Assert.False(app.Ui(Function() fm.mnUtama.Visible))
+            app.Ui(Sub()
+                       fm.tbSearch.Text = "rahasia"
                        fm.btnAdmin.PerformClick()
                    End Sub)
             Assert.True(app.Ui(Function() fm.mnUtama.Visible))

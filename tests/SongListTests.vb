@@ -103,6 +103,8 @@ Public Class SongListTests
                        MyProject.Forms.Background.cfg.dtPlayList.Rows.Add("Lagu 01", JaldaLiaApp.Clip("Lagu Satu_Penyanyi A_Indonesia_Pop.mp4", 60))
                    End Sub)
             Assert.True(app.WaitFor(Function() MyProject.Forms.iklan.Visible AndAlso MyProject.Forms.iklan.Opacity = 1))
+            ' The URL label is sized for the URL it draws, not for the running text.
+            Assert.Equal(app.Ui(Function() TextRenderer.MeasureText("http://karaoke.example", MyProject.Forms.iklan.lblUrl.Font).Width), app.Ui(Function() MyProject.Forms.iklan.lblUrl.Width))
             ' The row whose middle lies under the notice, in screen pixels.
             Dim target = app.Ui(Function()
                                     Dim grid = MyProject.Forms.fmData.dgAll, notice = MyProject.Forms.iklan.Bounds
@@ -205,6 +207,24 @@ Public Class SongListTests
 
             app.Ui(Sub() fm.mnEditDB.PerformClick())
             Assert.Equal({"Judul", "Penyanyi", "Bahasa", "Genre"}, app.Ui(Function() fm.dgAll.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).Select(Function(c) c.Name).ToArray()))
+            ' Copying an emptied cell leaves the clipboard alone; title and singer swap also for a title in brackets and
+            ' an empty singer.
+            app.Ui(Sub()
+                       table.Rows(0)("Judul") = "[Live] Lagu Satu"
+                       table.Rows(0)("Bahasa") = DBNull.Value
+                       fm.dgAll.ClearSelection()
+                       fm.dgAll.CurrentCell = fm.dgAll.Item(3, 0)
+                       fm.cmsCopy.PerformClick()
+                       fm.cmsSwitchJP.PerformClick()
+                   End Sub)
+            Assert.Equal("[Live] Lagu Satu", app.Ui(Function() table.Rows(0)("Penyanyi")))
+            ' A cell, not a row, is selected here: the preview starts no song, and its bar has none to seek.
+            app.Ui(Sub() fm.btnPreview.PerformClick())
+            Assert.True(app.WaitFor(Function() MyProject.Forms.Preview.Visible))
+            app.Ui(Sub()
+                       JaldaLiaApp.Raise(MyProject.Forms.Preview.previewTrackBar, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                       fm.btnPreview.PerformClick()
+                   End Sub)
             app.Ui(Sub() fm.mnEditDB.PerformClick())
         End Using
     End Sub

@@ -76,15 +76,16 @@ Public Class WebRemoteTests
 
     <Fact>
     Public Sub PlaylistListsCollectionAndQueue_AndALinkAddsItsSong()
-        File.WriteAllText(Path.Combine(web.Temp, "langitKoleksi.txt"), "Song One,/music/one.mp4,Song Two,/music/two.avi")
+        File.WriteAllText(Path.Combine(web.Temp, "langitKoleksi.txt"), "Song One,/music/one.mp4,Rock & Roll #2,/music/rock & roll #2.avi")
         File.WriteAllText(Path.Combine(web.Temp, "langitPlaylist.txt"), "Queued A,Queued B")
         Dim page = web.Fetch("playlist.aspx")
-        Dim link = Regex.Match(page, "id=""hl2"" href=""([^""]+)"">Song Two<").Groups(1).Value
-        Assert.Equal("?perintah=tambah/music/two.avi,Song Two", link)
+        Dim link = WebUtility.HtmlDecode(Regex.Match(page, "id=""hl2"" href=""([^""]+)"">Rock & Roll #2<").Groups(1).Value)
+        Assert.StartsWith("?perintah=tambah", link)
         Assert.Contains(">Queued B<", page)
         Assert.DoesNotContain("id=""hl3""", page)
+        ' The ampersand, hash and spaces of the path and title reach the command whole.
         web.Fetch("playlist.aspx" & link)
-        Assert.Equal("/music/two.avi,Song Two", web.Command())
+        Assert.Equal("/music/rock & roll #2.avi,Rock & Roll #2", web.Command())
     End Sub
 
     <Fact>
@@ -93,6 +94,12 @@ Public Class WebRemoteTests
         Assert.Equal("d4r4mlove", web.Command())
         Assert.Contains("Search : love", page)
         Assert.Contains("id=""ibHapusCari""", page)
+        ' A search whose command can't be written (here a folder stands in the file's place) still shows its page.
+        Dim command = Path.Combine(web.Temp, "langitInstruksi.txt")
+        File.Delete(command)
+        Directory.CreateDirectory(command)
+        Assert.Contains("Search : hello", web.Post("playlist.aspx", "tbSearch=hello"))
+        Directory.Delete(command)
         For Each button In {"ibHapusCari=1001", "ibPopular=200", "ibRecent=201", "ibKosong=1002"}
             Dim parts = button.Split("="c)
             web.Post("playlist.aspx?perintah=carilove", parts(0) & ".x=1&" & parts(0) & ".y=1")

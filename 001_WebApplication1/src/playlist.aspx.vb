@@ -141,7 +141,8 @@ Public Class Playlist
 
             Dim iArr As Int16
             For iArr = 0 To perpustakaanCacah.Count - 2 Step 2 'Ingat, elemen ke sekian bermula dari angka nol
-                tabelku.Rows.Add(perpustakaanCacah(iArr), "?perintah=tambah" & perpustakaanCacah(iArr + 1) & "," & perpustakaanCacah(iArr))
+                ' Encoded, so an ampersand, hash or space in the path or title stays in the command.
+                tabelku.Rows.Add(perpustakaanCacah(iArr), "?perintah=tambah" & Server.UrlEncode(perpustakaanCacah(iArr + 1) & "," & perpustakaanCacah(iArr)))
             Next
 
 
@@ -393,7 +394,6 @@ Public Class Playlist
                 pFS.SetLength(0)
 
             Catch
-                MsgBox("oi FS")
             End Try
 
             Dim SW As New StreamWriter(pFS)
@@ -407,7 +407,6 @@ Public Class Playlist
             SW.Close() 'Tutup untuk streamwriter
             pFS.Close() 'Juga Tutup hubungan dengan file teks
         Catch ex As Exception
-            MsgBox("oi SEMUA " & ex.ToString)
         End Try
         System.Threading.Thread.Sleep(500) 'Delay 0.5 detik
 

@@ -85,6 +85,8 @@ Public NotInheritable Class AboutBox1
         e.Graphics.FillPath(linGrBrush, m_TextPath)
 
         linGrBrush.Dispose()
+        m_TextPath.Dispose()
+        format.Dispose()
     End Sub
 
     Private Sub AboutBox1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -112,6 +114,8 @@ Public NotInheritable Class AboutBox1
         e.Graphics.FillPath(linGrBrush, m_TextPath)
 
         linGrBrush.Dispose()
+        m_TextPath.Dispose()
+        format.Dispose()
 
     End Sub
     Private Sub Label3_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Label3.Paint
@@ -135,6 +139,8 @@ Public NotInheritable Class AboutBox1
         e.Graphics.FillPath(linGrBrush, m_TextPath)
 
         linGrBrush.Dispose()
+        m_TextPath.Dispose()
+        format.Dispose()
     End Sub
     Private Sub Label4_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Label4.Paint
 
@@ -157,6 +163,8 @@ Public NotInheritable Class AboutBox1
 
         e.Graphics.FillPath(linGrBrush, m_TextPath)
         linGrBrush.Dispose()
+        m_TextPath.Dispose()
+        format.Dispose()
     End Sub
     Private Sub Label5_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Label5.Paint
 
@@ -179,6 +187,8 @@ Public NotInheritable Class AboutBox1
 
         e.Graphics.FillPath(linGrBrush, m_TextPath)
         linGrBrush.Dispose()
+        m_TextPath.Dispose()
+        format.Dispose()
     End Sub
     Private Sub AboutBox1_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
         ' The designer creates the form with Opacity 0, so it becomes visible only once it is

@@ -23,11 +23,11 @@ Public Class Konfigurasi
     Private ReadOnly fileKU As New fileKUtabel
 
     Public Sub New()
-        ' 64 rows, the value in column 1; a row the file lacks keeps its default.
+        ' 64 rows, the value in column 1; a row the file lacks keeps its default. Row 19 is the admin password.
         dtConfig.Columns.Add("No", GetType(String))
         dtConfig.Columns.Add("Nilai", GetType(String))
         Dim bawaan As New Dictionary(Of Integer, String) From {{0, "0"}, {1, "0"}, {2, "0"}, {4, "20"}, {5, "0"}, {6, "0"}, {7, "0"},
-            {15, "0"}, {16, "0"}, {17, "0"}, {18, "0"}, {21, "0"}, {25, "1"}, {27, "0"}, {29, "1"}, {31, "0"},
+            {15, "0"}, {16, "0"}, {17, "0"}, {18, "0"}, {19, "LANGIT"}, {21, "0"}, {25, "1"}, {27, "0"}, {29, "1"}, {31, "0"},
             {40, SystemFonts.DefaultFont.FontFamily.Name}, {41, "0"}, {43, "0"}, {48, "0"}, {62, "1"}, {63, "0"}}
         Dim simpanan = fileKU.keTabel(fileConfig, vbTab)
         For i = 0 To 63

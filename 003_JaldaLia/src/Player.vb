@@ -355,7 +355,8 @@ Public Class Player
     ''' <summary>
     ''' Starts a song. It converts .lvf files to a temp copy, reads the length, applies stored
     ''' volume, balance and transpose as configured, starts both processes and updates play
-    ''' statistics. Exceptions are swallowed, and loadingVideo is cleared afterwards in every case.
+    ''' statistics. Exceptions are swallowed, one before the song started clearing playerRun, and
+    ''' loadingVideo is cleared afterwards in every case.
     ''' </summary>
     Public Sub playVideo(ByVal pathna As String)
 
@@ -370,6 +371,7 @@ Public Class Player
         loadingVideo = True
 
         Dim asalnya As String
+        Dim sudahMulai As Boolean = False
         Try
             asalnya = pathna
             fmData.PushPlaylist()
@@ -377,7 +379,7 @@ Public Class Player
             If IO.File.Exists(pathna) Then
                 ' Set before the processes start so tmPlayer stops trying to start another song.
                 playerRun = True
-                If Path.GetExtension(pathna) = ".lvf" Then
+                If Path.GetExtension(pathna).ToLower = ".lvf" Then
 
                     ' Waits on the UI thread for a running conversion. kuconvert runs
                     ' synchronously here, so these loops only matter if another caller started
@@ -436,6 +438,7 @@ Public Class Player
                 ' Started back to back so both begin near the same position. Seeks are always sent
                 ' to both.
                 video.Start()
+                sudahMulai = True
                 audio.Start()
 
                 If foundRowsPlay.Count > 0 Then
@@ -500,7 +503,9 @@ Public Class Player
 
             End If
         Catch
-
+            ' A conversion, length probe or start that failed leaves nothing playing, so the next
+            ' tick goes on with the queue.
+            If Not sudahMulai Then playerRun = False
         End Try
         loadingVideo = False
     End Sub
@@ -1488,55 +1493,59 @@ Public Class Player
     ''' </summary>
     Public Sub kuconvert(ByVal nmFilenya As String)
         convertInProgress = True
-        Dim data() As Byte = IO.File.ReadAllBytes(nmFilenya)
-        Dim kira As Integer
+        ' Cleared also when reading or writing fails, so the next .lvf song does not wait forever.
+        Try
+            Dim data() As Byte = IO.File.ReadAllBytes(nmFilenya)
+            Dim kira As Integer
 
-        For kira = 0 To data.Count - 1
-            Select Case data(kira)
-                Case 1
-                    data(kira) = 254
-                Case 254
-                    data(kira) = 1
+            For kira = 0 To data.Count - 1
+                Select Case data(kira)
+                    Case 1
+                        data(kira) = 254
+                    Case 254
+                        data(kira) = 1
 
-                Case 12
-                    data(kira) = 233
-                Case 233
-                    data(kira) = 12
+                    Case 12
+                        data(kira) = 233
+                    Case 233
+                        data(kira) = 12
 
-                Case 25
-                    data(kira) = 222
-                Case 222
-                    data(kira) = 25
+                    Case 25
+                        data(kira) = 222
+                    Case 222
+                        data(kira) = 25
 
-                Case 37
-                    data(kira) = 210
-                Case 210
-                    data(kira) = 37
+                    Case 37
+                        data(kira) = 210
+                    Case 210
+                        data(kira) = 37
 
-                Case 49
-                    data(kira) = 195
-                Case 195
-                    data(kira) = 49
+                    Case 49
+                        data(kira) = 195
+                    Case 195
+                        data(kira) = 49
 
-                Case 51
-                    data(kira) = 182
-                Case 182
-                    data(kira) = 51
+                    Case 51
+                        data(kira) = 182
+                    Case 182
+                        data(kira) = 51
 
-                Case 64
-                    data(kira) = 177
-                Case 177
-                    data(kira) = 64
+                    Case 64
+                        data(kira) = 177
+                    Case 177
+                        data(kira) = 64
 
-                Case 77
-                    data(kira) = 162
-                Case 162
-                    data(kira) = 77
+                    Case 77
+                        data(kira) = 162
+                    Case 162
+                        data(kira) = 77
 
-            End Select
-        Next
-        IO.File.WriteAllBytes(Application.StartupPath + "\JaldaLia\Temp\dorreza.lvf", data)
-        convertInProgress = False
+                End Select
+            Next
+            IO.File.WriteAllBytes(Application.StartupPath + "\JaldaLia\Temp\dorreza.lvf", data)
+        Finally
+            convertInProgress = False
+        End Try
     End Sub
 
     ''' <summary>

@@ -29,13 +29,15 @@ Public Class Preview
 
     Private Sub previewTrackBar_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles previewTrackBar.MouseDown
         ' The command must end with a newline to be read; pausing_keep_force keeps the pause state
-        ' while seeking, and timepos is synced so the timer continues from the new point.
+        ' while seeking, and timepos is synced so the timer continues from the new point. With no
+        ' song started there is nothing to seek.
+        If Not sudahJalan Then Exit Sub
         previewVideo.StandardInput.Write("pausing_keep_force set_property time_pos " & previewTrackBar.Value & vbCrLf)
         timepos = previewTrackBar.Value
     End Sub
 
     Private Sub previewTrackBar_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles previewTrackBar.MouseMove
-        If e.Button <> Windows.Forms.MouseButtons.Left Then Exit Sub
+        If e.Button <> Windows.Forms.MouseButtons.Left Or Not sudahJalan Then Exit Sub
         previewVideo.StandardInput.Write("pausing_keep_force set_property time_pos " & previewTrackBar.Value & vbCrLf)
         timepos = previewTrackBar.Value
     End Sub
@@ -130,9 +132,8 @@ Public Class Preview
                         Me.Close()
                     Else
                         filepath = filename
-                        ' The comparison is case-sensitive, so ".LVF" is played without
-                        ' conversion.
-                        If Path.GetExtension(filename) = ".lvf" Then
+                        ' Any casing of the extension, ".LVF" too, is converted first.
+                        If Path.GetExtension(filename).ToLower = ".lvf" Then
                             kuconvert(filename)
                             While (convertInProgress)
                                 Threading.Thread.Sleep(1)
@@ -161,6 +162,8 @@ Public Class Preview
                         previewVideo.StartInfo.Arguments = " -wid " & ctlHandle & " " & "-osdlevel 0 -slave -really-quiet " & vops & "-ao dsound -hardframedrop -aspect " & _
                                                             screenratio & " -softvol -fs -af scaletempo=scale=1:speed=tempo -speed 1 -volume 0 " & filename
                         previewVideo.Start()
+                        ' The player's output is read and dropped, so a full pipe never stops it.
+                        previewVideo.BeginOutputReadLine()
                         tmrPreview.Start()
                         sudahJalan = True
                     End If

@@ -390,7 +390,7 @@ Public Class RunningText
                 pnlMask1.Width -= faktor
                 pnlMask1.Left += faktor
                 pnlMask2.Width -= faktor
-            ElseIf delay <= 0 Then
+            ElseIf delay > 0 Then
                 delay -= 1
             Else
                 loop3 = True

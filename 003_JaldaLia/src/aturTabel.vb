@@ -9,7 +9,7 @@ Public Class aturTabel
             .cbFolder.Items.Clear()
             For i As Integer = 0 To Background.cfg.dtJaldaLia.Rows.Count - 1
                 If Not .cbBahasa.Items.Contains(Background.cfg.dtJaldaLia.Rows(i).Item(3).ToString.ToUpper.Trim) Then
-                    .cbBahasa.Items.Add(Background.cfg.dtJaldaLia.Rows(i).Item(3).ToString.ToUpper)
+                    .cbBahasa.Items.Add(Background.cfg.dtJaldaLia.Rows(i).Item(3).ToString.ToUpper.Trim)
                 End If
                 ' Column 4 holds semicolon-separated categories; an empty field adds one blank
                 ' entry.

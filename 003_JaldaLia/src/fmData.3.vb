@@ -30,9 +30,9 @@ Partial Public Class fmData
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdmin.Click
         If mnPasswordProtected.Checked Then
-            ' The typed word is upper-cased before comparing, so any casing of it opens the menu;
-            ' a wrong word does nothing and shows no message.
-            If tbSearch.Text.ToUpper = "LANGIT" Then mnUtama.Show(Me.Left + pnlAdmin.Left + lblAdmin.Left, pnlAdmin.Top + lblAdmin.Top - mnUtama.Height)
+            ' The typed word is compared with the password in config row 19, both upper-cased, so
+            ' any casing of it opens the menu; a wrong word does nothing and shows no message.
+            If tbSearch.Text.ToUpper = Background.cfg.dtConfig.Rows(19)(1).ToString.ToUpper Then mnUtama.Show(Me.Left + pnlAdmin.Left + lblAdmin.Left, pnlAdmin.Top + lblAdmin.Top - mnUtama.Height)
         Else
             mnUtama.Show(Me.Left + pnlAdmin.Left + lblAdmin.Left, pnlAdmin.Top + lblAdmin.Top - mnUtama.Height)
         End If

@@ -155,9 +155,9 @@ Partial Public Class fmData
     End Sub
 
     Private Sub filterDGAll()
-        ' Brackets are removed and "%" is dropped below, so typed text cannot change the LIKE
-        ' pattern. Single quotes are doubled so they stay inside the string literal.
-        Dim txt As String = tbSearch.Text.Replace("[", "").Replace("]", "")
+        ' Brackets and "*" are removed and "%" is dropped below, so typed text cannot change the
+        ' LIKE pattern. Single quotes are doubled so they stay inside the string literal.
+        Dim txt As String = tbSearch.Text.Replace("[", "").Replace("]", "").Replace("*", "")
         If tbSearch.Text <> "Search..." Then
             If dgAll.Visible = True Then
                 If Background.cfg.dtJaldaLia Is Nothing = False Then

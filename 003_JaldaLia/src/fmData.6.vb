@@ -78,7 +78,7 @@ Partial Public Class fmData
             ' Single quotes are doubled so the path can sit inside the quoted Select filter. A
             ' path already in the database is queued from its existing row instead of being parsed
             ' again.
-            cariSamaan = Background.cfg.dtJaldaLia.Select("Path = '" & alamatnya.Replace("'", "''").Replace("%", "") & "'")
+            cariSamaan = Background.cfg.dtJaldaLia.Select("Path = '" & alamatnya.Replace("'", "''") & "'")
             If cariSamaan.Count <= 0 Then
                 parseFile(alamatnya)
                 ' parseFile has just appended the new row as the last one, and columns 1, 2 and 6
@@ -140,7 +140,7 @@ Partial Public Class fmData
                         If pemisahTitle2.Count >= 2 Then
                             pemisahan = ";"
                         Else
-                            pemisahTitle2 = System.Text.RegularExpressions.Regex.Split(judulnya, "$")
+                            pemisahTitle2 = System.Text.RegularExpressions.Regex.Split(judulnya, "\$")
                             If pemisahTitle2.Count >= 2 Then
                                 pemisahan = "$"
                             Else
@@ -299,15 +299,18 @@ Partial Public Class fmData
         ' Breadth-first walk: listDirectori grows while it is read, and counterCari is the index
         ' of the next folder to expand. bgw2 removes the head entry and decrements counterCari, so
         ' the index keeps pointing at the same folder as the list shrinks. Folders that cannot be
-        ' read are skipped by the empty Catch.
+        ' read are skipped by the empty Catch. Both workers change the list and the index under
+        ' one lock.
         While counterCari < listDirectori.Count
-            Try
-                For Each cariSubFolder In My.Computer.FileSystem.GetDirectories(listDirectori(counterCari), FileIO.SearchOption.SearchTopLevelOnly)
-                    listDirectori.Add(cariSubFolder)
-                Next
-            Catch
-            End Try
-            counterCari = counterCari + 1
+            SyncLock listDirectori
+                Try
+                    For Each cariSubFolder In My.Computer.FileSystem.GetDirectories(listDirectori(counterCari), FileIO.SearchOption.SearchTopLevelOnly)
+                        listDirectori.Add(cariSubFolder)
+                    Next
+                Catch
+                End Try
+                counterCari = counterCari + 1
+            End SyncLock
         End While
     End Sub
     Private Sub bgwIncludeSubFOlder_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwIncludeSubFOlder.RunWorkerCompleted
@@ -317,7 +320,9 @@ Partial Public Class fmData
     Private Sub tmLoadHDD_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmLoadHDD.Tick
         If listFileBaru.Count > 0 Then
             parseFile(listFileBaru.Item(0))
-            listFileBaru.RemoveAt(0)
+            SyncLock listFileBaru
+                listFileBaru.RemoveAt(0)
+            End SyncLock
         Else
             ' Stops only after bgw2 has finished and the file queue is empty, so files queued late
             ' are still parsed.
@@ -362,19 +367,24 @@ Partial Public Class fmData
         Dim isifolder As String
 
         ' Keeps polling until the folder walk has reported completion and every queued folder has
-        ' been emptied into listFileBaru.
+        ' been emptied into listFileBaru. Only a folder that the walk has already expanded
+        ' (counterCari past it) is taken, so its subfolders are not lost.
         While (pencarianselese = False Or listDirectori.Count > 0)
-            If listDirectori.Count > 0 Then
+            If listDirectori.Count > 0 And counterCari > 0 Then
                 Try
                     For Each isifolder In My.Computer.FileSystem.GetFiles _
                     (listDirectori.Item(0),
                      FileIO.SearchOption.SearchTopLevelOnly, "*.dat", "*.mpg", "*.avi", "*.mp3", "*.mid", "*.wav", "*.wmv", "*.flv", "*.mp4", "*.3gp", "*.m1v", "*.m2v", "*.mkv", "*.mpeg", "*.mpe", "*.mov", "*.vob", "*.lvf", "*.cdg", "*.flac")
-                        listFileBaru.Add(isifolder)
+                        SyncLock listFileBaru
+                            listFileBaru.Add(isifolder)
+                        End SyncLock
                     Next
                 Catch
                 End Try
-                listDirectori.RemoveAt(0)
-                counterCari = counterCari - 1
+                SyncLock listDirectori
+                    listDirectori.RemoveAt(0)
+                    counterCari = counterCari - 1
+                End SyncLock
             End If
         End While
     End Sub

@@ -196,8 +196,11 @@ Partial Public Class fmData
             Background.cfg.dtConfig.Rows(28)(1) = dgBGPath.FileName.ToString
             ' Row 28 keeps the chosen path even when this check fails.
             If File.Exists(Background.cfg.dtConfig.Rows(28)(1)) Then
-                Player.BackgroundImage = Background.ScaleImage(Image.FromFile(Background.cfg.dtConfig.Rows(28)(1)), Player.Height, Player.Width)
-                Background.BackgroundImage = Background.ScaleImage(Image.FromFile(Background.cfg.dtConfig.Rows(28)(1)), Background.Height, Background.Width)
+                ' Both scaled copies come from one opened image, released once they are made.
+                Using gambar = Image.FromFile(Background.cfg.dtConfig.Rows(28)(1))
+                    Player.BackgroundImage = Background.ScaleImage(gambar, Player.Height, Player.Width)
+                    Background.BackgroundImage = Background.ScaleImage(gambar, Background.Height, Background.Width)
+                End Using
                 ' This form always uses BGNA, whichever background is chosen.
                 Me.BackgroundImage = Background.ScaleImage(My.Resources.Resources.BGNA, Me.Height, Me.Width)
             End If

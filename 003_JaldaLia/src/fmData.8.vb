@@ -88,18 +88,17 @@ Partial Public Class fmData
                 Dim j As Integer
                 For i As Integer = 0 To liPath.Count - 1
                     ' The filter is a DataTable expression, so single quotes are doubled to keep
-                    ' each value inside its quoted literal, and square brackets are removed. For
-                    ' example, O'Neil becomes 'O''Neil'.
-                    dataRow = Background.cfg.dtJaldaLia.Select("Path = '" & liPath(i).Replace("'", "''").Replace("[", "").Replace("]", "") _
-                                                                & "' AND Judul = '" & liJudul(i).Replace("'", "''").Replace("[", "").Replace("]", "") _
-                                                                & "' AND Penyanyi = '" & liPenyanyi(i).Replace("'", "''").Replace("[", "").Replace("]", "") & "'")
+                    ' each value inside its quoted literal; square brackets stay, as "=" takes
+                    ' them literally. For example, O'Neil becomes 'O''Neil'.
+                    dataRow = Background.cfg.dtJaldaLia.Select("Path = '" & liPath(i).Replace("'", "''") _
+                                                                & "' AND Judul = '" & liJudul(i).Replace("'", "''") _
+                                                                & "' AND Penyanyi = '" & liPenyanyi(i).Replace("'", "''") & "'")
 
                     ' Every table row that matches all three values gets table columns 1 and 2
-                    ' exchanged, so grid rows with identical keys are all changed. An exception,
-                    ' for example from a DBNull cell, ends the whole click; rows already swapped
-                    ' stay swapped.
+                    ' exchanged, so grid rows with identical keys are all changed. An empty (DBNull)
+                    ' cell is exchanged like any other value.
                     For j = 0 To dataRow.Count - 1
-                        Dim temp As String = dataRow(j).Item(1)
+                        Dim temp As Object = dataRow(j).Item(1)
                         dataRow(j).Item(1) = dataRow(j).Item(2)
                         dataRow(j).Item(2) = temp
                     Next
@@ -131,12 +130,12 @@ Partial Public Class fmData
                 For i As Integer = 0 To liPath.Count - 1
                     ' Same key capture and escaping as cmsSwitchJP_Click, but table columns 1 and
                     ' 3 are exchanged.
-                    dataRow = Background.cfg.dtJaldaLia.Select("Path = '" & liPath(i).Replace("'", "''").Replace("[", "").Replace("]", "") _
-                                                                & "' AND Judul = '" & liJudul(i).Replace("'", "''").Replace("[", "").Replace("]", "") _
-                                                                & "' AND Penyanyi = '" & liPenyanyi(i).Replace("'", "''").Replace("[", "").Replace("]", "") & "'")
+                    dataRow = Background.cfg.dtJaldaLia.Select("Path = '" & liPath(i).Replace("'", "''") _
+                                                                & "' AND Judul = '" & liJudul(i).Replace("'", "''") _
+                                                                & "' AND Penyanyi = '" & liPenyanyi(i).Replace("'", "''") & "'")
 
                     For j = 0 To dataRow.Count - 1
-                        Dim temp As String = dataRow(j).Item(1)
+                        Dim temp As Object = dataRow(j).Item(1)
                         dataRow(j).Item(1) = dataRow(j).Item(3)
                         dataRow(j).Item(3) = temp
                     Next
@@ -167,12 +166,12 @@ Partial Public Class fmData
                 Dim j As Integer
                 For i As Integer = 0 To liPath.Count - 1
                     ' Same lookup as cmsSwitchJP_Click, but table columns 1 and 4 are exchanged.
-                    dataRow = Background.cfg.dtJaldaLia.Select("Path = '" & liPath(i).Replace("'", "''").Replace("[", "").Replace("]", "") _
-                                                                & "' AND Judul = '" & liJudul(i).Replace("'", "''").Replace("[", "").Replace("]", "") _
-                                                                & "' AND Penyanyi = '" & liPenyanyi(i).Replace("'", "''").Replace("[", "").Replace("]", "") & "'")
+                    dataRow = Background.cfg.dtJaldaLia.Select("Path = '" & liPath(i).Replace("'", "''") _
+                                                                & "' AND Judul = '" & liJudul(i).Replace("'", "''") _
+                                                                & "' AND Penyanyi = '" & liPenyanyi(i).Replace("'", "''") & "'")
 
                     For j = 0 To dataRow.Count - 1
-                        Dim temp As String = dataRow(j).Item(1)
+                        Dim temp As Object = dataRow(j).Item(1)
                         dataRow(j).Item(1) = dataRow(j).Item(4)
                         dataRow(j).Item(4) = temp
                     Next
@@ -202,12 +201,12 @@ Partial Public Class fmData
                 Dim j As Integer
                 For i As Integer = 0 To liPath.Count - 1
                     ' Same lookup as cmsSwitchJP_Click, but table columns 2 and 3 are exchanged.
-                    dataRow = Background.cfg.dtJaldaLia.Select("Path = '" & liPath(i).Replace("'", "''").Replace("[", "").Replace("]", "") _
-                                                                & "' AND Judul = '" & liJudul(i).Replace("'", "''").Replace("[", "").Replace("]", "") _
-                                                                & "' AND Penyanyi = '" & liPenyanyi(i).Replace("'", "''").Replace("[", "").Replace("]", "") & "'")
+                    dataRow = Background.cfg.dtJaldaLia.Select("Path = '" & liPath(i).Replace("'", "''") _
+                                                                & "' AND Judul = '" & liJudul(i).Replace("'", "''") _
+                                                                & "' AND Penyanyi = '" & liPenyanyi(i).Replace("'", "''") & "'")
 
                     For j = 0 To dataRow.Count - 1
-                        Dim temp As String = dataRow(j).Item(2)
+                        Dim temp As Object = dataRow(j).Item(2)
                         dataRow(j).Item(2) = dataRow(j).Item(3)
                         dataRow(j).Item(3) = temp
                     Next
@@ -237,12 +236,12 @@ Partial Public Class fmData
                 Dim j As Integer
                 For i As Integer = 0 To liPath.Count - 1
                     ' Same lookup as cmsSwitchJP_Click, but table columns 2 and 4 are exchanged.
-                    dataRow = Background.cfg.dtJaldaLia.Select("Path = '" & liPath(i).Replace("'", "''").Replace("[", "").Replace("]", "") _
-                                                                & "' AND Judul = '" & liJudul(i).Replace("'", "''").Replace("[", "").Replace("]", "") _
-                                                                & "' AND Penyanyi = '" & liPenyanyi(i).Replace("'", "''").Replace("[", "").Replace("]", "") & "'")
+                    dataRow = Background.cfg.dtJaldaLia.Select("Path = '" & liPath(i).Replace("'", "''") _
+                                                                & "' AND Judul = '" & liJudul(i).Replace("'", "''") _
+                                                                & "' AND Penyanyi = '" & liPenyanyi(i).Replace("'", "''") & "'")
 
                     For j = 0 To dataRow.Count - 1
-                        Dim temp As String = dataRow(j).Item(2)
+                        Dim temp As Object = dataRow(j).Item(2)
                         dataRow(j).Item(2) = dataRow(j).Item(4)
                         dataRow(j).Item(4) = temp
                     Next
@@ -273,12 +272,12 @@ Partial Public Class fmData
                 Dim j As Integer
                 For i As Integer = 0 To liPath.Count - 1
                     ' Same lookup as cmsSwitchJP_Click, but table columns 3 and 4 are exchanged.
-                    dataRow = Background.cfg.dtJaldaLia.Select("Path = '" & liPath(i).Replace("'", "''").Replace("[", "").Replace("]", "") _
-                                                                & "' AND Judul = '" & liJudul(i).Replace("'", "''").Replace("[", "").Replace("]", "") _
-                                                                & "' AND Penyanyi = '" & liPenyanyi(i).Replace("'", "''").Replace("[", "").Replace("]", "") & "'")
+                    dataRow = Background.cfg.dtJaldaLia.Select("Path = '" & liPath(i).Replace("'", "''") _
+                                                                & "' AND Judul = '" & liJudul(i).Replace("'", "''") _
+                                                                & "' AND Penyanyi = '" & liPenyanyi(i).Replace("'", "''") & "'")
 
                     For j = 0 To dataRow.Count - 1
-                        Dim temp As String = dataRow(j).Item(3)
+                        Dim temp As Object = dataRow(j).Item(3)
                         dataRow(j).Item(3) = dataRow(j).Item(4)
                         dataRow(j).Item(4) = temp
                     Next
@@ -290,8 +289,9 @@ Partial Public Class fmData
     End Sub
 
     Private Sub cmsCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmsCopy.Click
-        ' Only the first entry of SelectedCells is copied, however many cells are selected.
-        If dgAll.SelectedCells.Count > 0 Then Clipboard.SetText(dgAll.SelectedCells(0).Value)
+        ' Only the first entry of SelectedCells is copied, however many cells are selected. An
+        ' empty cell leaves the clipboard as it is, as SetText takes no empty text.
+        If dgAll.SelectedCells.Count > 0 AndAlso Convert.ToString(dgAll.SelectedCells(0).Value) <> "" Then Clipboard.SetText(dgAll.SelectedCells(0).Value)
     End Sub
 
     Private Sub cmsPaste_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmsPaste.Click
@@ -312,9 +312,9 @@ Partial Public Class fmData
                 Dim dataRow() As DataRow
                 Dim j As Integer
                 For i As Integer = 0 To liPath.Count - 1
-                    dataRow = Background.cfg.dtJaldaLia.Select("Path = '" & liPath(i).Replace("'", "''").Replace("[", "").Replace("]", "") _
-                                                                & "' AND Judul = '" & liJudul(i).Replace("'", "''").Replace("[", "").Replace("]", "") _
-                                                                & "' AND Penyanyi = '" & liPenyanyi(i).Replace("'", "''").Replace("[", "").Replace("]", "") & "'")
+                    dataRow = Background.cfg.dtJaldaLia.Select("Path = '" & liPath(i).Replace("'", "''") _
+                                                                & "' AND Judul = '" & liJudul(i).Replace("'", "''") _
+                                                                & "' AND Penyanyi = '" & liPenyanyi(i).Replace("'", "''") & "'")
 
                     ' The grid column index iKolom is used directly as the table column index.
                     ' Grid column positions and table column positions are taken to match.
@@ -368,7 +368,7 @@ Partial Public Class fmData
             For j As Integer = 0 To liPath.Count - 1
                 ' Rows are matched on Path alone, so every table row with that path is removed,
                 ' including rows that are not shown or not selected.
-                dataRows = Background.cfg.dtJaldaLia.Select("Path = '" & liPath(j).Replace("'", "''").Replace("[", "").Replace("]", "") & "'")
+                dataRows = Background.cfg.dtJaldaLia.Select("Path = '" & liPath(j).Replace("'", "''") & "'")
                 If dataRows.Count > 0 Then
                     For i As Int16 = 0 To dataRows.Count - 1
                         ' Select returns an array, so removing rows from the table does not

@@ -100,6 +100,8 @@ Public Class iklan
             format)
         e.Graphics.FillPath(lgBrush, path)
         lgBrush.Dispose()
+        path.Dispose()
+        format.Dispose()
         ' Each paint moves the red stop 0.05 along the gradient and reverses direction past either
         ' end, so repainting on every tick animates the colours.
         m_Middle += m_Delta
@@ -115,9 +117,8 @@ Public Class iklan
 
 
         cb.Colors = New Color() {Color.FromArgb(alpa, 0, 0, 255), Color.FromArgb(alpa, 255, 0, 0), Color.FromArgb(alpa, 255, 255, 255)}
-        ' The red stop position here is m_Delta, so this label's gradient does not follow
-        ' m_Middle.
-        cb.Positions = New Single() {0.0F, m_Delta, 1.0F} 'The gradient is created with 3 colors
+        ' The red stop moves with m_Middle, as on the URL label.
+        cb.Positions = New Single() {0.0F, m_Middle, 1.0F} 'The gradient is created with 3 colors
 
         lgBrush.InterpolationColors = cb
 
@@ -136,6 +137,8 @@ Public Class iklan
 
         e.Graphics.FillPath(lgBrush, path)
         lgBrush.Dispose()
+        path.Dispose()
+        format.Dispose()
         m_Middle += m_Delta
         If m_Middle > 1 OrElse m_Middle < 0 Then
             m_Delta = -m_Delta
@@ -177,19 +180,20 @@ Public Class iklan
         ' Uses the configured style if the family has it, else Bold, else Regular, else Italic.
         fnt = New Font(nmFont, ukFont * 1.5, IIf(fntFamily.IsStyleAvailable(fStyle), fStyle, IIf(fntFamily.IsStyleAvailable(FontStyle.Bold), FontStyle.Bold, IIf(fntFamily.IsStyleAvailable(FontStyle.Regular), FontStyle.Regular, FontStyle.Italic))), GraphicsUnit.Point)
         fnt1 = New Font(nmFont, ukFont * 2, IIf(fntFamily.IsStyleAvailable(fStyle), fStyle, IIf(fntFamily.IsStyleAvailable(FontStyle.Bold), FontStyle.Bold, IIf(fntFamily.IsStyleAvailable(FontStyle.Regular), FontStyle.Regular, FontStyle.Italic))), GraphicsUnit.Point)
-        lblUrl.Font = fnt
-        lblSize = TextRenderer.MeasureText(RunningText.lblRunningText.Text, fnt)
-        lblUrl.Width = lblSize.Width
-        lblUrl.Height = lblSize.Height
-        lblUrl.Left = (Me.Width - lblUrl.Width) / 2
-        lblUrl.Top = Me.Height - lblUrl.Height
-        Me.tmrIklan.Start()
-
         iklanList = New List(Of String)
         iklanList.Add("JALDALIA")
         iklanList.Add("PROGRAM KARAOKE UNTUK PC")
         iklanList.Add("kontak@example.com - 0000000000")
         iklanList.Add("http://karaoke.example")
+
+        ' Sized for the URL that lblUrl_Paint draws.
+        lblUrl.Font = fnt
+        lblSize = TextRenderer.MeasureText(iklanList(3), fnt)
+        lblUrl.Width = lblSize.Width
+        lblUrl.Height = lblSize.Height
+        lblUrl.Left = (Me.Width - lblUrl.Width) / 2
+        lblUrl.Top = Me.Height - lblUrl.Height
+        Me.tmrIklan.Start()
 
         Me.Opacity = 1
     End Sub

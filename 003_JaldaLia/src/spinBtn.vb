@@ -36,7 +36,7 @@ Public Class spinBtn
             Me.Label1.Text = kembalian.ToString("F" & nilaiBelakangKoma)
         End If
         ' Label1 is hidden and only measures the auto-sized text for centring.
-        g.DrawString(Me.Label1.Text, Me.Label1.Font, New SolidBrush(Color.White), -bsarP + Me.PictureBox1.Width / 2 - Me.Label1.Width / 2, -bsarL + Me.PictureBox1.Height / 2 - Me.Label1.Height / 2)
+        g.DrawString(Me.Label1.Text, Me.Label1.Font, Brushes.White, -bsarP + Me.PictureBox1.Width / 2 - Me.Label1.Width / 2, -bsarL + Me.PictureBox1.Height / 2 - Me.Label1.Height / 2)
         g = Nothing
     End Sub
     Property Awal() As Double
@@ -115,9 +115,8 @@ Public Class spinBtn
             Else
                 kembalian = Math.Round(kembalian, nilaiBelakangKoma)
             End If
-            ' With a negative minimum, half the range is subtracted, e.g. -50..50 at 75% gives 75
-            ' - 50 = 25.
-            If nilaiMinimum < 0 Then kembalian -= tengahnya
+            ' The sweep starts at the minimum, e.g. -50..50 at 75% gives 75 - 50 = 25.
+            kembalian += nilaiMinimum
             RaiseEvent Mutar()
         End If
     End Sub
@@ -127,7 +126,7 @@ Public Class spinBtn
         PictureBox1.Width = Me.Width * pembanding / 100
         PictureBox1.Height = Me.Height * pembanding / 100
         Me.PictureBox1.Left = (Me.Width - Me.PictureBox1.Width) / 2
-        Me.PictureBox1.Top = (Me.Height - Me.PictureBox1.Height) / 4
+        Me.PictureBox1.Top = (Me.Height - Me.PictureBox1.Height) / 2
 
         fnt = New Font(Me.Label1.Font.Name, Me.Height / 4, FontStyle.Bold, GraphicsUnit.Pixel)
         Me.Label1.Font = fnt
@@ -147,15 +146,9 @@ Public Class spinBtn
         tengahnya = totalAngka / 2
 
         Dim hasilpersen As Double = 0
-        hasilpersen = startup / totalAngka * 100
-        ' With a negative minimum, the start value counts from the middle, so 0 in -50..50 gives
-        ' 50%.
-        If nilaiMinimum < 0 Then
-            hasilpersen += 50
-            kembalian = startup
-        Else
-            kembalian = hasilpersen
-        End If
+        ' The start value counts from the minimum, so 0 in -50..50 gives 50%.
+        hasilpersen = (startup - nilaiMinimum) / totalAngka * 100
+        kembalian = startup
         ' -135 is the minimum position; 50% gives 0, the upright knob.
         i = i + hasilpersen / 100 * 270
 
@@ -169,13 +162,8 @@ Public Class spinBtn
         tengahnya = totalAngka / 2
 
         Dim hasilpersen As Double = 0
-        hasilpersen = hasilnya / totalAngka * 100
-        If nilaiMinimum < 0 Then
-            hasilpersen += 50
-            kembalian = hasilnya
-        Else
-            kembalian = hasilpersen
-        End If
+        hasilpersen = (hasilnya - nilaiMinimum) / totalAngka * 100
+        kembalian = hasilnya
         i = i + hasilpersen / 100 * 270
 
         Me.PictureBox1.Invalidate()

@@ -25,6 +25,8 @@ Public Class LangitMplayer
                 commandPlayerCopy.StartInfo.CreateNoWindow = True
                 commandPlayerCopy.StartInfo.Arguments = "-y"
                 commandPlayerCopy.Start()
+                ' The unpacking goes on after its handle is released.
+                commandPlayerCopy.Dispose()
 
             End If
         Catch ex As Exception
@@ -40,6 +42,7 @@ Public Class LangitMplayer
                 commandffConverterCopy.StartInfo.CreateNoWindow = True
                 commandffConverterCopy.StartInfo.Arguments = "-y"
                 commandffConverterCopy.Start()
+                commandffConverterCopy.Dispose()
             End If
         Catch ex As Exception
             MsgBox("Gagal Mengcopy LangitMplayer" + ex.ToString)
@@ -113,6 +116,7 @@ Public Class LangitMplayer
             langitIISE.StartInfo.CreateNoWindow = True
             langitIISE.StartInfo.Arguments = "-y"
             langitIISE.Start()
+            langitIISE.Dispose()
         End If
     End Sub
 
@@ -130,6 +134,7 @@ Public Class LangitMplayer
             liwhp.StartInfo.CreateNoWindow = True
             liwhp.StartInfo.Arguments = "-y"
             liwhp.Start()
+            liwhp.Dispose()
         End If
     End Sub
     Private Sub WriteResourceFile(filePath As String, data As Byte())
