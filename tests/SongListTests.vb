@@ -230,6 +230,37 @@ Public Class SongListTests
     End Sub
 
     <Fact>
+    Public Sub AddFromFolderWithSubfoldersListsTheSongsOfEveryLevel()
+        ' Mono's folder dialog selects only a folder under its root, the Desktop.
+        Dim folder = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Desktop), "JaldaLia lagu"), inner = Path.Combine(folder, "a", "b")
+        Directory.CreateDirectory(inner)
+        File.Copy(JaldaLiaApp.Clip("Lagu Satu_Penyanyi A_Indonesia_Pop.mp4"), Path.Combine(folder, "Lagu Atas_Penyanyi A.mp4"), True)
+        File.Copy(JaldaLiaApp.Clip("Lagu Satu_Penyanyi A_Indonesia_Pop.mp4"), Path.Combine(inner, "Lagu Dalam_Penyanyi B.mp4"), True)
+        Using app As New JaldaLiaApp()
+            Dim fm = app.Ui(Function() MyProject.Forms.fmData)
+            ' Subfolders too: Yes; then the folder, chosen in the folder dialog's tree.
+            app.Answer(Sub() fm.mnTambahFolder.PerformClick(), Sub(dialog) JaldaLiaApp.Press(dialog, "Yes"))
+            Dim tree As TreeView = Nothing
+            Assert.True(app.WaitFor(Function()
+                                        tree = Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible).SelectMany(Function(f) f.Controls.OfType(Of TreeView)).FirstOrDefault()
+                                        Return tree IsNot Nothing
+                                    End Function))
+            Threading.Thread.Sleep(1000)
+            app.Ui(Sub() tree.GetType().GetProperty("SelectedPath").SetValue(tree, folder))
+            tree.BeginInvoke(New Action(Sub() JaldaLiaApp.Press(tree.FindForm(), "OK")))
+            ' The search ends with a message.
+            Dim done As Form = Nothing
+            Assert.True(app.WaitFor(Function()
+                                        done = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible And f.GetType().Name = "MessageBoxForm")
+                                        Return done IsNot Nothing
+                                    End Function, 60))
+            done.BeginInvoke(New Action(Sub() JaldaLiaApp.Press(done, "OK")))
+            Assert.Equal({"Lagu Atas", "Lagu Dalam"}, app.Ui(Function() MyProject.Forms.Background.cfg.dtJaldaLia.Rows.Cast(Of DataRow).Select(Function(r) r("Judul").ToString).OrderBy(Function(t) t).ToArray()))
+        End Using
+        Directory.Delete(folder, True)
+    End Sub
+
+    <Fact>
     Public Sub NewEntryTopHitsAndRecentPlaySortTheList()
         Using app As New JaldaLiaApp()
             app.Ui(Sub()
