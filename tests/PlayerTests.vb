@@ -161,28 +161,22 @@ Public Class PlayerTests
     Public Sub PasswordOpensTheAdminMenuOnlyForLangit_HelpAndCallCanBeTurnedOff()
         Using app As New JaldaLiaApp()
             Dim fm = app.Ui(Function() MyProject.Forms.fmData)
-            app.Ui(Sub()
-                       fm.mnPasswordProtected.PerformClick()
-                       fm.btnAdmin.PerformClick()
-                   End Sub)
-            Assert.False(app.Ui(Function() fm.mnUtama.Visible))
-            app.Ui(Sub()
-                       fm.tbSearch.Text = "Langit"
-                       fm.btnAdmin.PerformClick()
-                   End Sub)
-            Assert.True(app.Ui(Function() fm.mnUtama.Visible))
+            ' Whether Admin opens its menu with this word in the search box.
+            Dim opens = Function(word As String)
+                            app.Ui(Sub()
+                                       fm.mnUtama.Close()
+                                       fm.tbSearch.Text = word
+                                       fm.btnAdmin.PerformClick()
+                                   End Sub)
+                            Return app.Ui(Function() fm.mnUtama.Visible)
+                        End Function
+            app.Ui(Sub() fm.mnPasswordProtected.PerformClick())
+            Assert.False(opens("Search..."))
+            Assert.True(opens("Langit"))
             ' The password is the setting in config row 19.
-            app.Ui(Sub()
-                       fm.mnUtama.Close()
-                       MyProject.Forms.Background.cfg.dtConfig.Rows(19)(1) = "Rahasia"
-                       fm.btnAdmin.PerformClick()
-                   End Sub)
-            Assert.False(app.Ui(Function() fm.mnUtama.Visible))
-            app.Ui(Sub()
-                       fm.tbSearch.Text = "rahasia"
-                       fm.btnAdmin.PerformClick()
-                   End Sub)
-            Assert.True(app.Ui(Function() fm.mnUtama.Visible))
+            app.Ui(Sub() MyProject.Forms.Background.cfg.dtConfig.Rows(19)(1) = "Rahasia")
+            Assert.False(opens("Langit"))
+            Assert.True(opens("rahasia"))
             app.Ui(Sub()
                        fm.mnUtama.Close()
                        fm.mnDisableHelp.PerformClick()
