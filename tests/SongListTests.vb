@@ -207,8 +207,7 @@ Public Class SongListTests
 
             app.Ui(Sub() fm.mnEditDB.PerformClick())
             Assert.Equal({"Judul", "Penyanyi", "Bahasa", "Genre"}, app.Ui(Function() fm.dgAll.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).Select(Function(c) c.Name).ToArray()))
-            ' Copying an emptied cell leaves the clipboard alone; title and singer swap also for a title in brackets and
-            ' an empty singer.
+            ' Copying an emptied cell leaves the clipboard alone; title and singer swap also for a title in brackets.
             app.Ui(Sub()
                        table.Rows(0)("Judul") = "[Live] Lagu Satu"
                        table.Rows(0)("Bahasa") = DBNull.Value
@@ -233,9 +232,10 @@ Public Class SongListTests
     Public Sub AddFromFolderWithSubfoldersListsTheSongsOfEveryLevel()
         ' Mono's folder dialog selects only a folder under its root, the Desktop.
         Dim folder = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Desktop), "JaldaLia lagu"), inner = Path.Combine(folder, "a", "b")
+        Dim song = JaldaLiaApp.Clip("Lagu Satu_Penyanyi A_Indonesia_Pop.mp4")
         Directory.CreateDirectory(inner)
-        File.Copy(JaldaLiaApp.Clip("Lagu Satu_Penyanyi A_Indonesia_Pop.mp4"), Path.Combine(folder, "Lagu Atas_Penyanyi A.mp4"), True)
-        File.Copy(JaldaLiaApp.Clip("Lagu Satu_Penyanyi A_Indonesia_Pop.mp4"), Path.Combine(inner, "Lagu Dalam_Penyanyi B.mp4"), True)
+        File.Copy(song, Path.Combine(folder, "Lagu Atas_Penyanyi A.mp4"), True)
+        File.Copy(song, Path.Combine(inner, "Lagu Dalam_Penyanyi B.mp4"), True)
         Using app As New JaldaLiaApp()
             Dim fm = app.Ui(Function() MyProject.Forms.fmData)
             ' Subfolders too: Yes; then the folder, chosen in the folder dialog's tree.

@@ -12,7 +12,6 @@ Public Class spinBtn
     Public Event Mutar()
 
     Private totalAngka As Integer = 0
-    Private tengahnya As Double = 0
     Private fnt As Font
 
     Private jaraknyainteger As Boolean = True
@@ -143,7 +142,6 @@ Public Class spinBtn
         fnt = New Font(Me.Label1.Font.Name, Me.Height / 4, FontStyle.Bold, GraphicsUnit.Pixel)
         Me.Label1.Font = fnt
         totalAngka = nilaiMaksimum - nilaiMinimum
-        tengahnya = totalAngka / 2
 
         Dim hasilpersen As Double = 0
         ' The start value counts from the minimum, so 0 in -50..50 gives 50%.
@@ -159,7 +157,6 @@ Public Class spinBtn
         i = -135
 
         totalAngka = nilaiMaksimum - nilaiMinimum
-        tengahnya = totalAngka / 2
 
         Dim hasilpersen As Double = 0
         hasilpersen = (hasilnya - nilaiMinimum) / totalAngka * 100
