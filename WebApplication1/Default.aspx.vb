@@ -33,7 +33,7 @@ Public Class _Default
     ''' <summary>
     ''' One handler serves all twelve buttons; sender tells which one was pressed.
     ''' </summary>
-    Protected Sub BTPrev_Click(sender As Object, e As ImageClickEventArgs) Handles BTPrev.Click, BTPlayPause.Click, BTNext.Click, BTLeft.Click, BTCenter.Click, BTRight.Click, BTMute.Click, BTVolDec.Click, BTVolInc.Click, BTFlat.Click, BTNatural.Click, BTSharp.Click
+    Protected Sub RemoteButton_Click(sender As Object, e As ImageClickEventArgs) Handles BTPrev.Click, BTPlayPause.Click, BTNext.Click, BTLeft.Click, BTCenter.Click, BTRight.Click, BTMute.Click, BTVolDec.Click, BTVolInc.Click, BTFlat.Click, BTNatural.Click, BTSharp.Click
         If (klikProses = False) Then
             klikProses = True
             ' The player reads this same file in the temp folder, so the name must match on both

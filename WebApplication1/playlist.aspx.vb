@@ -335,7 +335,7 @@ Public Class Playlist
     End Sub
 
     'Tombol hapus pada "search"
-    Protected Sub ibHapusCariClick(ByVal sender As System.Object, ByVal e As System.Web.UI.ImageClickEventArgs) Handles ibHapusCari.Click
+    Protected Sub ibHapusCari_Click(ByVal sender As System.Object, ByVal e As System.Web.UI.ImageClickEventArgs) Handles ibHapusCari.Click
         'Masih sama dengan button popular
         Try
             'Bisa saja kita akan mengirim memori ke file
