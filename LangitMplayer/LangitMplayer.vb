@@ -7,20 +7,20 @@ Public Class LangitMplayer
     Sub New()
         My.Application.ChangeCulture("en-US")
 
-        Dim dirSilangitTemp As String = Path.GetTempPath
-        Dim strFileSize As String = Path.GetTempPath + "silangit.flv"
+        Dim dirTemp As String = Path.GetTempPath
+        Dim strSilangit As String = Path.GetTempPath + "silangit.flv"
         Dim strFileNotFound As String = Path.GetTempPath + "FileNotFound.wmv"
         Dim subFontTemp As String = Path.GetTempPath + "mplayer\subfont.ttf"
         Dim MPlDirTemp As String = Path.GetTempPath + "mplayer"
-        Dim dbDirTemp As String = Path.GetTempPath + "langitDB.csv"
+        Dim dbFileTemp As String = Path.GetTempPath + "langitDB.csv"
 
         Try
             ' Extraction runs again on every start until LangitMplayer.exe exists in the temp
             ' folder. LMP.exe alone does not count.
-            If File.Exists(dirSilangitTemp + "LangitMplayer.exe") = False Then
-                WriteResourceFile(dirSilangitTemp + "LMP.exe", My.Resources.LMP)
+            If File.Exists(dirTemp + "LangitMplayer.exe") = False Then
+                WriteResourceFile(dirTemp + "LMP.exe", My.Resources.LMP)
                 Dim commandPlayerCopy As New Process
-                commandPlayerCopy.StartInfo.FileName = dirSilangitTemp + "LMP.exe"
+                commandPlayerCopy.StartInfo.FileName = dirTemp + "LMP.exe"
                 commandPlayerCopy.StartInfo.UseShellExecute = False
                 commandPlayerCopy.StartInfo.CreateNoWindow = True
                 commandPlayerCopy.StartInfo.Arguments = "-y"
@@ -33,11 +33,11 @@ Public Class LangitMplayer
             MsgBox("Gagal Mengcopy LangitMplayer" + ex.ToString)
         End Try
         Try
-            If File.Exists(dirSilangitTemp + "langitff.exe") = False Then
-                WriteResourceFile(dirSilangitTemp + "lff.exe", My.Resources.lff)
+            If File.Exists(dirTemp + "langitff.exe") = False Then
+                WriteResourceFile(dirTemp + "lff.exe", My.Resources.lff)
 
                 Dim commandffConverterCopy As New Process
-                commandffConverterCopy.StartInfo.FileName = dirSilangitTemp + "lff.exe"
+                commandffConverterCopy.StartInfo.FileName = dirTemp + "lff.exe"
                 commandffConverterCopy.StartInfo.UseShellExecute = False
                 commandffConverterCopy.StartInfo.CreateNoWindow = True
                 commandffConverterCopy.StartInfo.Arguments = "-y"
@@ -48,16 +48,16 @@ Public Class LangitMplayer
             MsgBox("Gagal Mengcopy LangitMplayer" + ex.ToString)
         End Try
         Try
-            If File.Exists(dirSilangitTemp + "logoRec.png") = False Then
-                My.Resources.logoRec.Save(dirSilangitTemp + "logoRec.png")
+            If File.Exists(dirTemp + "logoRec.png") = False Then
+                My.Resources.logoRec.Save(dirTemp + "logoRec.png")
             End If
         Catch ex As Exception
             MsgBox("Gagal Mengcopy logoRec.png converter" + ex.ToString)
         End Try
 
         Try
-            If File.Exists(strFileSize) = False Then
-                File.WriteAllBytes(strFileSize, My.Resources.silangit)
+            If File.Exists(strSilangit) = False Then
+                File.WriteAllBytes(strSilangit, My.Resources.silangit)
             End If
         Catch ex As Exception
             MsgBox("Gagal Mengcopy Video Start ke temporary path" + ex.ToString)
@@ -86,8 +86,8 @@ Public Class LangitMplayer
 
         End Try
         Try
-            If File.Exists(dbDirTemp) = False Then
-                File.WriteAllBytes(dbDirTemp, My.Resources.langitDB)
+            If File.Exists(dbFileTemp) = False Then
+                File.WriteAllBytes(dbFileTemp, My.Resources.langitDB)
             End If
         Catch ex As Exception
 
@@ -128,13 +128,13 @@ Public Class LangitMplayer
 
             WriteResourceFile(webHostPath, My.Resources.LangitWebHost)
 
-            Dim liwhp As New Process
-            liwhp.StartInfo.FileName = webHostPath
-            liwhp.StartInfo.UseShellExecute = False
-            liwhp.StartInfo.CreateNoWindow = True
-            liwhp.StartInfo.Arguments = "-y"
-            liwhp.Start()
-            liwhp.Dispose()
+            Dim langitWebHost As New Process
+            langitWebHost.StartInfo.FileName = webHostPath
+            langitWebHost.StartInfo.UseShellExecute = False
+            langitWebHost.StartInfo.CreateNoWindow = True
+            langitWebHost.StartInfo.Arguments = "-y"
+            langitWebHost.Start()
+            langitWebHost.Dispose()
         End If
     End Sub
     Private Sub WriteResourceFile(filePath As String, data As Byte())
@@ -150,11 +150,11 @@ Public Class LangitMplayer
 
         ' Replaces the placeholder token with the LangitWebHost folder path, so the site's
         ' physicalPath points at the unpacked web host.
-        Dim secData = My.Resources.LangitHostConfig.ToString.Replace("l4n61T", langitHostPath)
+        Dim configText = My.Resources.LangitHostConfig.Replace("l4n61T", langitHostPath)
         ' An existing config is never updated, so a changed resource or temp path only takes
         ' effect after the file is deleted.
         If File.Exists(langitHostConfigPath) = False Then
-            File.WriteAllText(langitHostConfigPath, secData)
+            File.WriteAllText(langitHostConfigPath, configText)
         End If
     End Sub
 
