@@ -1,3 +1,6 @@
+Option Strict Off
+Option Explicit On
+
 Imports System.Collections.Generic
 Imports System.Threading
 Imports System.Threading.Thread
@@ -95,4 +98,76 @@ Partial Public Class fmData
     ''' rounding; compare ranges instead.
     ''' </summary>
     Private waktuRecording As Double
+
+    Public fileKEtabel As New fileKUtabel
+    Public durasi As Integer = 0
+    Dim lebar As Integer = 800
+    Dim tinggi As Integer = 40
+    Dim inclSubFolder As Boolean = False
+    Dim folderInit As String = ""
+    Dim fileKetemu As Integer = 0
+    Dim counterCari As Integer = 0
+    Dim listDirectori As New List(Of String)
+    Dim listFileBaru As New List(Of String)
+    Dim counterTimerLoadHdd As Integer = 0
+    Dim pencarianselese As Boolean = False
+    Dim pencarianselese2 As Boolean = False
+    Dim listHDD As New List(Of String)
+    Public nmFileRekaman As String = "Rekaman"
+    Public sedangMerekam As Boolean = False
+    Dim tVol As Int16 = 20
+    Dim ctrRec As Integer = 0
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        ' The Finally block makes the base Dispose run even if disposing the components throws.
+        Try
+            ' Components are released only on an explicit Dispose, not from the finalizer, and the
+            ' container stays Nothing when the designer added none.
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+#Region "Designer Events"
+
+    Private Sub fmData_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' Ends the whole application, so any other open forms close along with this window. Mono's
+        ' Application.Exit raises this event again, hence not from inside Application.Exit.
+        If e.CloseReason <> CloseReason.ApplicationExitCall Then Application.Exit()
+    End Sub
+
+    Private Sub fmData_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Sets the culture for this thread, so number and date formatting after this follows US
+        ' rules whatever the Windows settings are.
+        My.Application.ChangeCulture("en-US")
+    End Sub
+
+#End Region
+
+    Private Sub fmData_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        Me.SetStyle(ControlStyles.OptimizedDoubleBuffer, True)
+        ' Width / 20 gives a Double here, and Option Strict Off converts it to Integer with
+        ' banker's rounding: 1030 gives 51.5 and then 52, while 1010 gives 50.5 and then 50.
+        lbrTombol = Me.Width / 20
+
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdmin.Click
+        If mnPasswordProtected.Checked Then
+            ' The typed word is compared with the password in config row 19, both upper-cased, so
+            ' any casing of it opens the menu; a wrong word does nothing and shows no message.
+            If tbSearch.Text.ToUpper = Background.cfg.dtConfig.Rows(19)(1).ToString.ToUpper Then mnUtama.Show(Me.Left + pnlAdmin.Left + lblAdmin.Left, pnlAdmin.Top + lblAdmin.Top - mnUtama.Height)
+        Else
+            mnUtama.Show(Me.Left + pnlAdmin.Left + lblAdmin.Left, pnlAdmin.Top + lblAdmin.Top - mnUtama.Height)
+        End If
+    End Sub
 End Class
