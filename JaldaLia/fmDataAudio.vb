@@ -1,6 +1,6 @@
-' The Audio menu's filters (Volume MAX, resampling, sub-woofer, extra stereo, noise removal, headphone)
-' and Remote DB Location. Each filter goes into Player's option fields and is applied to the playing song
-' through Player.aplyFilter.
+' The Audio menu's filters (Volume MAX, resampling, sub-woofer, extra stereo, noise removal, headphone),
+' its vocal remover and Remote DB Location. Each filter goes into Player's option fields and is applied to
+' the playing song through Player.aplyFilter.
 Partial Public Class fmData
 
     Private Sub mnVolMax_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnVolMax10.Click, mnVolMax50.Click, mnVolMax100.Click, mnVolMax200.Click, mnVolMax300.Click, mnVolMax500.Click, mnVolMax1000.Click
@@ -52,6 +52,15 @@ Partial Public Class fmData
                 mnRemoteDB.Checked = False
                 mnRemoteDB.PerformClick()
             End If
+        End If
+    End Sub
+
+    Private Sub mnVocalRemover_Click(sender As Object, e As EventArgs) Handles mnVocalRemover.Click
+        ' Checked removes the singer's voice; unchecked restores the original sound.
+        If mnVocalRemover.Checked = True Then
+            Player.vocRemover()
+        Else
+            Player.vocRemoverReset()
         End If
     End Sub
 End Class

@@ -1,3 +1,4 @@
+Imports System.Runtime.InteropServices
 Imports System.ComponentModel
 Imports System.Drawing.Drawing2D
 Imports System.Drawing.Text
@@ -138,4 +139,19 @@ Partial Public Class fmData
         teksRecording = ""
         btnRecording.Invalidate()
     End Sub
+
+    Friend NotInheritable Class NativeMethods
+        ' mciSendString sends a command string to an MCI (Media Control Interface) device
+
+        Private Sub New()
+        End Sub
+
+        ''' <summary>
+        ''' CharSet.Unicode makes the marshaller bind mciSendStringW and pass UTF-16 strings; a
+        ''' nonzero return is an MCI error code.
+        ''' </summary>
+        <DllImport("winmm.dll", EntryPoint:="mciSendString", CharSet:=CharSet.Unicode)>
+        Friend Shared Function mciSendString(command As String, buffer As String, bufferSize As Integer, hwndCallback As IntPtr) As Integer
+        End Function
+    End Class
 End Class
