@@ -1,6 +1,8 @@
 Imports System.IO
 Imports System.ComponentModel
 Imports System.Text.RegularExpressions
+' Editing the database in the song list (swap, copy, paste, delete), saving and loading playlists, the
+' Options menu and Remote DB.
 Partial Public Class fmData
     Inherits System.Windows.Forms.Form
 

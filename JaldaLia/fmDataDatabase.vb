@@ -1,6 +1,9 @@
 Imports System.IO
 Imports Microsoft.VisualBasic.FileIO
 
+' The Database menu (add a file, a folder or the whole computer; backup, optimise, load, save, edit), the
+' start-up volume and transpose items, the main menu's opening and closing, the call and FB buttons and No
+' Background.
 Partial Public Class fmData
     Inherits System.Windows.Forms.Form
 

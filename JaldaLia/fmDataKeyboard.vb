@@ -5,6 +5,7 @@ Imports System.Diagnostics.Process
 Imports System.Data
 Imports JaldaLia.Background
 Imports System.Data.DataRow
+' The on-screen keyboard (its two layouts, its keys, showing and hiding it) and the song list's grid events.
 Partial Public Class fmData
     Inherits System.Windows.Forms.Form
 

@@ -1,5 +1,7 @@
 Imports System.IO
 
+' Fonts, backgrounds, language, help and About, the hover effects of the buttons, the filter buttons, the
+' sound-effect button, the download view and emptying the database.
 Partial Public Class fmData
     Inherits System.Windows.Forms.Form
 

@@ -1,3 +1,5 @@
+' The playlist (its grid, buttons and queue), search and filters, the transport buttons and knobs, and the
+' check items and text boxes of the admin menu's settings.
 Partial Public Class fmData
     Inherits System.Windows.Forms.Form
 
