@@ -1087,7 +1087,7 @@ Public Class Player
     ''' buttons by position, and ignored while recording. A miss sets waktutampil to 1 so the
     ''' overlay fades soon.
     ''' </summary>
-    Private Sub Background_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles VideoPanel.MouseClick
+    Private Sub VideoPanel_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles VideoPanel.MouseClick
         If Background.layarnya.jlhLayar = 1 Or fmData.mnForceSinglePrimer.Checked Or fmData.mnForceSingleSecunder.Checked Then
 
             If Not fmData.sedangMerekam Then
@@ -1187,7 +1187,7 @@ Public Class Player
     ''' dgDownload it starts, cancels or repeats a download depending on the row's status. In the
     ''' playlist it moves the row to the top. Exceptions are swallowed.
     ''' </summary>
-    Private Sub Background_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles VideoPanel.MouseDoubleClick
+    Private Sub VideoPanel_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles VideoPanel.MouseDoubleClick
         Try
             If Background.layarnya.jlhLayar = 1 Or fmData.mnForceSinglePrimer.Checked Or fmData.mnForceSingleSecunder.Checked Then
 
@@ -1319,7 +1319,7 @@ Public Class Player
     ''' Dragging the highlight right past the playlist's left edge queues the row. The highlight
     ''' then snaps back.
     ''' </summary>
-    Private Sub Background_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles VideoPanel.MouseUp
+    Private Sub VideoPanel_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles VideoPanel.MouseUp
         If Background.layarnya.jlhLayar = 1 Or fmData.mnForceSinglePrimer.Checked Or fmData.mnForceSingleSecunder.Checked Then
             If Not fmData.sedangMerekam Then
                 Try
@@ -1395,7 +1395,7 @@ Public Class Player
     ''' Moves the highlights as the pointer passes over fmData's areas, and lets a left-drag carry a
     ''' row toward the playlist. A move of more than 25 px across or 5 px down starts the fade-in.
     ''' </summary>
-    Private Sub Background_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles VideoPanel.MouseMove
+    Private Sub VideoPanel_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles VideoPanel.MouseMove
         If Background.layarnya.jlhLayar = 1 Or fmData.mnForceSinglePrimer.Checked Or fmData.mnForceSingleSecunder.Checked Then
             If Not fmData.sedangMerekam Then
                 If Math.Abs(tempX - e.X) > 25 Or Math.Abs(tempY - e.Y) > 5 Then

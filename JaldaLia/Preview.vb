@@ -46,7 +46,7 @@ Public Class Preview
         timepos = -1
     End Sub
 
-    Private Sub pnlPreview_MouseDoubleClick1(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnlPreview.MouseDoubleClick
+    Private Sub pnlPreview_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnlPreview.MouseDoubleClick
         ' Adds the original file path, not the temp copy; filepath stays empty when no file was
         ' opened.
         If filepath <> "" Then Background.cfg.dtPlayList.Rows.Add(judulna, filepath)

@@ -161,7 +161,7 @@ Partial Public Class fmData
 
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdmin.Click
+    Private Sub btnAdmin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdmin.Click
         If mnPasswordProtected.Checked Then
             ' The typed word is compared with the password in config row 19, both upper-cased, so
             ' any casing of it opens the menu; a wrong word does nothing and shows no message.

@@ -227,7 +227,7 @@ Partial Public Class fmData
         Background.BackgroundImage = Background.ScaleImage(My.Resources.Resources.BG03, Background.Height, Background.Width)
         Me.BackgroundImage = Background.ScaleImage(My.Resources.Resources.BGNA, Me.Height, Me.Width)
     End Sub
-    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnAbout.Click
+    Private Sub mnAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnAbout.Click
         AboutBox1.Show(Me)
     End Sub
     Private Sub mnCBBahasa_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnCBBahasa.SelectedIndexChanged

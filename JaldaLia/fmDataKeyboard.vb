@@ -393,7 +393,7 @@ Handles btO.MouseDown, btP.MouseDown, btQ.MouseDown, btR.MouseDown, btS.MouseDow
         End If
     End Sub
 
-    Private Sub ScroolBarDGall_berubah() Handles scrBarAll.berubah
+    Private Sub scrBarAll_berubah() Handles scrBarAll.berubah
         ' The scroll bar is shared between the two grids. The download grid takes precedence
         ' whenever it is visible.
         If dgDownload.Visible Then

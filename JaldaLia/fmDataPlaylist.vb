@@ -380,15 +380,15 @@ Partial Public Class fmData
         Player.waktutampil = 50
     End Sub
 
-    Private Sub btNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
+    Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
         Player.NextVid()
     End Sub
 
-    Private Sub btReplay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRewind.Click
+    Private Sub btnRewind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRewind.Click
         Player.setTimePos(0)
     End Sub
 
-    Private Sub btPLay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPlay.Click
+    Private Sub btnPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPlay.Click
         Player.pausekan()
     End Sub
 
@@ -430,7 +430,7 @@ Partial Public Class fmData
         btnAdmin.PerformClick()
     End Sub
 
-    Private Sub mnExit_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnExit.Click
+    Private Sub mnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnExit.Click
         Application.Exit()
     End Sub
 
@@ -477,23 +477,23 @@ Partial Public Class fmData
         mnBalanceLEFT.Checked = False
         mnBalanceLastSetting.Checked = False
     End Sub
-    Private Sub mnAudioLeft_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnBalanceLEFT.Click
+    Private Sub mnBalanceLEFT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnBalanceLEFT.Click
         unchekVolBalance()
         mnBalanceLEFT.Checked = True
         ' Config row 5 holds the balance choice: "-1" left, "0" stereo, "1" right, or "D" / "L".
         Background.cfg.dtConfig.Rows(5).Item(1) = "-1"
     End Sub
-    Private Sub mnAudioStereo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnBalanceSTEREO.Click
+    Private Sub mnBalanceSTEREO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnBalanceSTEREO.Click
         unchekVolBalance()
         mnBalanceSTEREO.Checked = True
         Background.cfg.dtConfig.Rows(5).Item(1) = "0"
     End Sub
-    Private Sub mnAudioRight_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnBalanceRIGHT.Click
+    Private Sub mnBalanceRIGHT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnBalanceRIGHT.Click
         unchekVolBalance()
         mnBalanceRIGHT.Checked = True
         Background.cfg.dtConfig.Rows(5).Item(1) = "1"
     End Sub
-    Private Sub mnAudioDB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnBalanceDB.Click
+    Private Sub mnBalanceDB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnBalanceDB.Click
         unchekVolBalance()
         mnBalanceDB.Checked = True
         Background.cfg.dtConfig.Rows(5).Item(1) = "D"
@@ -589,7 +589,7 @@ Partial Public Class fmData
         End If
     End Sub
 
-    Private Sub mnSimpanPerubahanDB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnSaveDBonExit.Click
+    Private Sub mnSaveDBonExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnSaveDBonExit.Click
         If mnSaveDBonExit.Checked = True Then
             Background.cfg.dtConfig.Rows(29).Item(1) = "1"
         Else

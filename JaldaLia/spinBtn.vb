@@ -80,7 +80,7 @@ Public Class spinBtn
         sudut(e.X, e.Y)
     End Sub
 
-    Private Sub tblPutar_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
+    Private Sub spinBtn_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
         If e.Button = MouseButtons.Left Then
             sudut(e.X, e.Y)
         End If
@@ -120,7 +120,7 @@ Public Class spinBtn
         End If
     End Sub
 
-    Private Sub tblPutar_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub spinBtn_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
 
         PictureBox1.Width = Me.Width * pembanding / 100
         PictureBox1.Height = Me.Height * pembanding / 100
