@@ -564,8 +564,8 @@ Public Class Player
                     Dim acak As New Random
                     ' Next(RowCount - 1) returns 0 to RowCount - 2, and 0 when there is one row.
                     ' The added row is played on a later tick.
-                    Dim acaknguy As Integer = acak.Next(fmData.dgAll.RowCount - 1)
-                    Background.cfg.dtPlayList.Rows.Add(fmData.dgAll(1, acaknguy).Value, fmData.dgAll(6, acaknguy).Value)
+                    Dim barisAcak As Integer = acak.Next(fmData.dgAll.RowCount - 1)
+                    Background.cfg.dtPlayList.Rows.Add(fmData.dgAll(1, barisAcak).Value, fmData.dgAll(6, barisAcak).Value)
                 End If
             Else
                 ' An empty queue ends any running recording. In single-screen mode fmData is shown

@@ -119,7 +119,7 @@ Public Class Preview
         pnlPreview.Left = 0
         Dim screenratio As Double
         Dim filename As String
-        Dim Langitplayer As String
+        Dim playerPath As String
         Dim ctlHandle As Integer
         Dim vops As String
         Dim jmlSec As Integer
@@ -144,13 +144,13 @@ Public Class Preview
                         jmlSec = Player.getTimeLength(filename)
                         previewTrackBar.MaxValue = jmlSec
                         filename = """" & filename & """"
-                        Langitplayer = Application.StartupPath & "\JaldaLia\Tools\LangitMplayer.exe"
+                        playerPath = Application.StartupPath & "\JaldaLia\Tools\LangitMplayer.exe"
                         ctlHandle = pnlPreview.Handle
                         vops = "-vo direct3d "
                         ' For example, a 352 by 192 panel gives about 1.83.
                         screenratio = pnlPreview.Width / pnlPreview.Height
 
-                        previewVideo.StartInfo.FileName = Langitplayer
+                        previewVideo.StartInfo.FileName = playerPath
                         previewVideo.StartInfo.UseShellExecute = False
                         previewVideo.StartInfo.RedirectStandardInput = True
                         previewVideo.StartInfo.RedirectStandardOutput = True

@@ -98,9 +98,9 @@ Public Class SoundEffect
             lblMask.Font = fontbFile
         End With
         If dgSoundEffect.RowCount > 0 Then
-            Dim patok As String = Application.StartupPath & "\JaldaLia\Tools\LangitMplayer.exe"
+            Dim playerPath As String = Application.StartupPath & "\JaldaLia\Tools\LangitMplayer.exe"
             widPreview = pnlAudioEffect.Handle
-            audioEffect.StartInfo.FileName = patok
+            audioEffect.StartInfo.FileName = playerPath
             audioEffect.StartInfo.UseShellExecute = False
             audioEffect.StartInfo.RedirectStandardInput = True
             audioEffect.StartInfo.RedirectStandardOutput = True

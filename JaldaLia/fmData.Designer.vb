@@ -245,9 +245,9 @@ Partial Class fmData
         Me.mnWInOsk = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator16 = New System.Windows.Forms.ToolStripSeparator()
         Me.mnExit = New System.Windows.Forms.ToolStripMenuItem()
-        Me.bgwIncludeSubFOlder = New System.ComponentModel.BackgroundWorker()
+        Me.bgwIncludeSubFolder = New System.ComponentModel.BackgroundWorker()
         Me.tmLoadHDD = New System.Windows.Forms.Timer(Me.components)
-        Me.bgw2 = New System.ComponentModel.BackgroundWorker()
+        Me.bgwListFiles = New System.ComponentModel.BackgroundWorker()
         Me.fontDlg = New System.Windows.Forms.FontDialog()
         Me.pnlBawah = New System.Windows.Forms.Panel()
         Me.btnRecording = New System.Windows.Forms.Button()
@@ -2700,17 +2700,17 @@ Partial Class fmData
         Me.mnExit.Size = New System.Drawing.Size(311, 30)
         Me.mnExit.Text = "Exit"
         '
-        'bgwIncludeSubFOlder
+        'bgwIncludeSubFolder
         '
-        Me.bgwIncludeSubFOlder.WorkerReportsProgress = True
+        Me.bgwIncludeSubFolder.WorkerReportsProgress = True
         '
         'tmLoadHDD
         '
         Me.tmLoadHDD.Interval = 5
         '
-        'bgw2
+        'bgwListFiles
         '
-        Me.bgw2.WorkerReportsProgress = True
+        Me.bgwListFiles.WorkerReportsProgress = True
         '
         'pnlBawah
         '
@@ -3447,9 +3447,9 @@ Partial Class fmData
     Friend WithEvents mnTransposeNormal As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnTransposeDB As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnTransposeLastSeting As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents bgwIncludeSubFOlder As System.ComponentModel.BackgroundWorker
+    Friend WithEvents bgwIncludeSubFolder As System.ComponentModel.BackgroundWorker
     Friend WithEvents tmLoadHDD As System.Windows.Forms.Timer
-    Friend WithEvents bgw2 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents bgwListFiles As System.ComponentModel.BackgroundWorker
     Friend WithEvents btnFB As System.Windows.Forms.Button
     Friend WithEvents btnCallW As System.Windows.Forms.Button
     Friend WithEvents lblCallW As System.Windows.Forms.Label

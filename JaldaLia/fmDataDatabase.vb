@@ -94,7 +94,7 @@ Partial Public Class fmData
     End Sub
 
     Public Sub parseFile(ByVal alamatna As String)
-        Dim titleArtist() As String = {".mp3", ".mid", ".wav", ".mpe", ".flac"} ' ada tambahan Extention untuk audio
+        Dim audioExt() As String = {".mp3", ".mid", ".wav", ".mpe", ".flac"} ' ada tambahan Extention untuk audio
         Dim singer As String = ""
         Dim bahasa As String = ""
         Dim kategori As String = ""
@@ -211,7 +211,7 @@ Partial Public Class fmData
             pLayar = "-1"
             ' The extension comparison is case-sensitive, so only lower-case extensions in the
             ' list are stored as Audio.
-            If titleArtist.Contains(extFile) Then
+            If audioExt.Contains(extFile) Then
                 vA = "Audio"
                 pLayar = "0"
             End If
@@ -259,18 +259,18 @@ Partial Public Class fmData
             folderInit = loadFolder.SelectedPath.ToString
             If Not folderInit = "" Then
                 If inclSubFolder Then
-                    If Not bgwIncludeSubFOlder.IsBusy Then
-                        ' The search runs as a pipeline. bgwIncludeSubFOlder collects folders into
-                        ' listDirectori, bgw2 moves their files into listFileBaru, and tmLoadHDD
-                        ' parses one file per tick on the UI thread, where parseFile can update
-                        ' the combo boxes.
+                    If Not bgwIncludeSubFolder.IsBusy Then
+                        ' The search runs as a pipeline. bgwIncludeSubFolder collects folders into
+                        ' listDirectori, bgwListFiles moves their files into listFileBaru, and
+                        ' tmLoadHDD parses one file per tick on the UI thread, where parseFile can
+                        ' update the combo boxes.
                         listDirectori.Clear()
                         listDirectori.Add(folderInit)
                         counterCari = 0
-                        bgwIncludeSubFOlder.RunWorkerAsync()
+                        bgwIncludeSubFolder.RunWorkerAsync()
                     End If
-                    If Not bgw2.IsBusy Then
-                        bgw2.RunWorkerAsync()
+                    If Not bgwListFiles.IsBusy Then
+                        bgwListFiles.RunWorkerAsync()
                     End If
                     pencarianselese = False
                     pencarianselese2 = False
@@ -296,14 +296,14 @@ Partial Public Class fmData
         End If
     End Sub
 
-    Private Sub bgwIncludeSubFOlder_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwIncludeSubFOlder.DoWork
+    Private Sub bgwIncludeSubFolder_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwIncludeSubFolder.DoWork
         Dim cariSubFolder As String
 
         ' Breadth-first walk: listDirectori grows while it is read, and counterCari is the index
-        ' of the next folder to expand. bgw2 removes the head entry and decrements counterCari, so
-        ' the index keeps pointing at the same folder as the list shrinks. Folders that cannot be
-        ' read are skipped by the empty Catch. Both workers change the list and the index under
-        ' one lock.
+        ' of the next folder to expand. bgwListFiles removes the head entry and decrements
+        ' counterCari, so the index keeps pointing at the same folder as the list shrinks. Folders
+        ' that cannot be read are skipped by the empty Catch. Both workers change the list and the
+        ' index under one lock.
         While counterCari < listDirectori.Count
             SyncLock listDirectori
                 Try
@@ -316,7 +316,7 @@ Partial Public Class fmData
             End SyncLock
         End While
     End Sub
-    Private Sub bgwIncludeSubFOlder_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwIncludeSubFOlder.RunWorkerCompleted
+    Private Sub bgwIncludeSubFolder_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwIncludeSubFolder.RunWorkerCompleted
         pencarianselese = True
     End Sub
 
@@ -327,8 +327,8 @@ Partial Public Class fmData
                 listFileBaru.RemoveAt(0)
             End SyncLock
         Else
-            ' Stops only after bgw2 has finished and the file queue is empty, so files queued late
-            ' are still parsed.
+            ' Stops only after bgwListFiles has finished and the file queue is empty, so files queued
+            ' late are still parsed.
             If pencarianselese2 Then
                 tmLoadHDD.Stop()
                 dgAll.Sort(dgAll.Columns("tglUpdate"), ComponentModel.ListSortDirection.Descending)
@@ -339,7 +339,7 @@ Partial Public Class fmData
 
     Private Sub mnTambahKomputer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnTambahKomputer.Click
         Dim allDrives() As DriveInfo
-        Dim anu As DriveInfo
+        Dim drive As DriveInfo
         allDrives = DriveInfo.GetDrives()
         listHDD.Clear()
         listDirectori.Clear()
@@ -347,26 +347,26 @@ Partial Public Class fmData
         pencarianselese = False
         pencarianselese2 = False
 
-        For Each anu In allDrives
+        For Each drive In allDrives
             ' Only fixed drives that are ready are searched. Drive names such as "C:\" become the
             ' root folders.
-            If anu.DriveType = IO.DriveType.Fixed And anu.IsReady Then
-                listDirectori.Add(anu.Name.ToString)
+            If drive.DriveType = IO.DriveType.Fixed And drive.IsReady Then
+                listDirectori.Add(drive.Name.ToString)
             End If
         Next
 
-        If Not bgwIncludeSubFOlder.IsBusy Then
-            bgwIncludeSubFOlder.RunWorkerAsync()
+        If Not bgwIncludeSubFolder.IsBusy Then
+            bgwIncludeSubFolder.RunWorkerAsync()
         End If
-        If Not bgw2.IsBusy Then
-            bgw2.RunWorkerAsync()
+        If Not bgwListFiles.IsBusy Then
+            bgwListFiles.RunWorkerAsync()
         End If
 
         dgAll.Sort(dgAll.Columns("tglUpdate"), ComponentModel.ListSortDirection.Ascending)
 
         tmLoadHDD.Start()
     End Sub
-    Private Sub bgw2_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgw2.DoWork
+    Private Sub bgwListFiles_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwListFiles.DoWork
         Dim isifolder As String
 
         ' Keeps polling until the folder walk has reported completion and every queued folder has
@@ -391,7 +391,7 @@ Partial Public Class fmData
             End If
         End While
     End Sub
-    Private Sub bgw2_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgw2.RunWorkerCompleted
+    Private Sub bgwListFiles_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwListFiles.RunWorkerCompleted
         pencarianselese2 = True
     End Sub
 
@@ -415,13 +415,13 @@ Partial Public Class fmData
         If hasil = MsgBoxResult.Ok Then
             Dim fileTidakAda As DataTable
             Dim dtBaru As DataTable
-            Dim jmlltdkAda As Integer
+            Dim indexTerakhir As Integer
             Dim filehilang As fileKUtabel
             Dim listIdx As New List(Of DataRow)
-            Dim listKosong As New List(Of String)
+            Dim pathTerlihat As New List(Of String)
 
             ' This is the last row index, because the loop bound is inclusive.
-            jmlltdkAda = Background.cfg.dtJaldaLia.Rows.Count - 1
+            indexTerakhir = Background.cfg.dtJaldaLia.Rows.Count - 1
 
             Me.Cursor = Cursors.WaitCursor
 
@@ -431,16 +431,16 @@ Partial Public Class fmData
             ' A row is marked "x" in column 21 (Reserved) when its file is gone, or when its path
             ' was already seen. The first occurrence of a path is kept. For example, three rows
             ' with the same existing path keep the first and drop two.
-            For a As Integer = 0 To jmlltdkAda
+            For a As Integer = 0 To indexTerakhir
                 If Not File.Exists(Background.cfg.dtJaldaLia.Rows(a).Item(6).ToString) Then ' kalau file tidak ada
                     Background.cfg.dtJaldaLia.Rows(a).Item(21) = "x"
                     fileTidakAda.Rows.Add(fileTidakAda.Rows.Count + 1, Background.cfg.dtJaldaLia.Rows(a).Item(6))
 
                 Else
-                    If listKosong.Contains(Background.cfg.dtJaldaLia.Rows(a).Item(6).ToString) Then ' kalau pathnya ada yang sama
+                    If pathTerlihat.Contains(Background.cfg.dtJaldaLia.Rows(a).Item(6).ToString) Then ' kalau pathnya ada yang sama
                         Background.cfg.dtJaldaLia.Rows(a).Item(21) = "x"
                     Else
-                        listKosong.Add(Background.cfg.dtJaldaLia.Rows(a).Item(6).ToString)
+                        pathTerlihat.Add(Background.cfg.dtJaldaLia.Rows(a).Item(6).ToString)
                     End If
 
                 End If

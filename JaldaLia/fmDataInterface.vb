@@ -191,11 +191,11 @@ Partial Public Class fmData
         sender.BackgroundImage.RotateFlip(RotateFlipType.RotateNoneFlipY)
     End Sub
     Private Sub mnBG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnBG.Click
-        Dim dgBGPath As New OpenFileDialog
-        dgBGPath.Filter = "Gambar |*.jpg;*.png;*.gif;*.bmp"
-        dgBGPath.RestoreDirectory = True
-        If dgBGPath.ShowDialog = DialogResult.OK Then
-            Background.cfg.dtConfig.Rows(28)(1) = dgBGPath.FileName.ToString
+        Dim ofdBG As New OpenFileDialog
+        ofdBG.Filter = "Gambar |*.jpg;*.png;*.gif;*.bmp"
+        ofdBG.RestoreDirectory = True
+        If ofdBG.ShowDialog = DialogResult.OK Then
+            Background.cfg.dtConfig.Rows(28)(1) = ofdBG.FileName.ToString
             ' Row 28 keeps the chosen path even when this check fails.
             If File.Exists(Background.cfg.dtConfig.Rows(28)(1)) Then
                 ' Both scaled copies come from one opened image, released once they are made.
