@@ -311,7 +311,7 @@ Public Class Player
 
         If Background.cfg.dtConfig.Rows(25)(1).ToString = "1" Then
             pause = False
-            pathna = Chr(34) + IVF + Chr(34)
+            pathna = ControlChars.Quote + IVF + ControlChars.Quote
 
             idleRun = True
             timePos = 0.0
@@ -333,7 +333,7 @@ Public Class Player
 
         Dim pathna As String = IVF
 
-        pathna = Chr(34) + pathna + Chr(34)
+        pathna = ControlChars.Quote + pathna + ControlChars.Quote
         idle.StartInfo.Arguments = " -wid " & widAudio & " -vo null -ao dsound -softvol -slave -really-quiet -volume 5 -af scaletempo=scale=1:speed=pitch -frames 180 " + pathna
         idle.Start()
 
@@ -346,7 +346,7 @@ Public Class Player
 
         Dim pathna As String = pathlucu
 
-        pathna = Chr(34) + pathna + Chr(34)
+        pathna = ControlChars.Quote + pathna + ControlChars.Quote
         suaralucu.StartInfo.Arguments = " -wid " & widSuaraLucu & " -vo null -ao dsound -softvol -slave -really-quiet -volume 50 " + pathna
         suaralucu.Start()
 
@@ -409,7 +409,7 @@ Public Class Player
 
                 ' Quotes are stripped and apostrophes doubled because the value sits inside a
                 ' DataTable Select expression. For example, O'Neil becomes O''Neil.
-                foundRowsPlay = Background.cfg.dtJaldaLia.Select("Path = '" + asalnya.Replace(Chr(34), "").Replace("'", "''") + "'")
+                foundRowsPlay = Background.cfg.dtJaldaLia.Select("Path = '" + asalnya.Replace(ControlChars.Quote, "").Replace("'", "''") + "'")
                 ' Row 43 chooses the volume source. "0" takes it from the menu text box and "1"
                 ' from the song's saved Volume; any other value keeps the current volume.
                 If Background.cfg.dtConfig.Rows(43)(1) = "0" Then
@@ -427,7 +427,7 @@ Public Class Player
                 End If
 
                 ' Quoted so a path with spaces reaches MPlayer as one argument.
-                pathna = Chr(34) + pathna + Chr(34)
+                pathna = ControlChars.Quote + pathna + ControlChars.Quote
                 video.StartInfo.Arguments = " -wid " & widVideo & " -osdlevel 0 -slave -really-quiet " + VidOption + "-ao dsound " + framedrop + "-aspect " & AspekRasio & " -softvol " + softVolMax + "-fs -af volnorm=2:0.25 " + _
     resampleRate + extraStereo + subWofer + removeNoise + headphoneImprove + "-af-add scaletempo=scale=1:speed=tempo -speed 1 -volume " & volume & " " & pathna
                 ' The audio process starts at volume 0. setTranspose and setVolume later decide
@@ -594,9 +594,7 @@ Public Class Player
     ''' keeps a paused player paused after the command.
     ''' </summary>
     Public Sub setTimePos(ByVal pos As Short)
-        Dim tempVol As Integer
         If playerRun Then
-            tempVol = volume
             timePos = pos
             ' Commands are sent only while playerRun is set, since a process that was never
             ' started has no stdin to write to.
@@ -746,8 +744,6 @@ Public Class Player
 
         dummy.Start()
 
-        Dim tulisan As List(Of String) = New List(Of String)
-
         Dim output As String = dummy.StandardOutput.ReadLine()
         utama = ""
 
@@ -769,16 +765,14 @@ Public Class Player
     ''' numeric length appears, a read fails, or the length is zero or negative.
     ''' </summary>
     Public Function getTimeLength(ByVal pathna As String) As Double
-        Dim utama As String
         Dim realLen As Double
         Dim panjang As String
         Dim counter As Short
-        pathna = Chr(34) + pathna + Chr(34)
+        pathna = ControlChars.Quote + pathna + ControlChars.Quote
         dummy.StartInfo.Arguments = " -vo null -ao null -frames 0 -identify 4 " + pathna
 
         dummy.Start()
 
-        Dim tulisan As List(Of String) = New List(Of String)
         Dim output As String = ""
         realLen = 1000.0
         counter = 0
@@ -817,8 +811,6 @@ Public Class Player
     ''' and is cleared in ss_Exited.
     ''' </summary>
     Public Sub screenCapture(ByVal folderna As String, ByVal flVidna As String, ByVal detikna As Short)
-        Dim obat As String
-
         If Not lagiSS Then
             lagiSS = True
             ss.StartInfo.Arguments = " -nosound -vo jpeg:quality=10:outdir=" + folderna + " -frames 1 -ss " & detikna & " -loop 1 " + flVidna
@@ -884,7 +876,7 @@ Public Class Player
     Public Sub playIklan(ByVal pathna As String)
 
 
-        pathna = Chr(34) + pathna + Chr(34)
+        pathna = ControlChars.Quote + pathna + ControlChars.Quote
 
         idle.StartInfo.Arguments = " -wid " & widVideo & " -osdlevel 0 -slave -really-quiet " + VidOption + "-ao dsound " + framedrop + "-aspect " & AspekRasio & " -softvol -fs -af scaletempo=scale=1:speed=tempo -speed 1 -volume " & volume & " " & pathna
         idle.Start()

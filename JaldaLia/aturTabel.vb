@@ -1,6 +1,6 @@
 Public Class aturTabel
     Public Sub aturCombo()
-        Dim pecah(), pecahKategori(), pecahFolder() As String
+        Dim pecah(), pecahKategori() As String
 
         With fmData
             ' Cleared first so entries from rows no longer in the table disappear.

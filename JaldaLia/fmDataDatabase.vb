@@ -405,7 +405,7 @@ Partial Public Class fmData
         okenya = saveDlg.ShowDialog()
         If okenya = DialogResult.OK Then
             Dim csv As New fileKUtabel
-            csv.keFile(saveDlg.FileName.ToString, Chr(9), Background.cfg.dtJaldaLia)
+            csv.keFile(saveDlg.FileName.ToString, vbTab, Background.cfg.dtJaldaLia)
         End If
     End Sub
     Private Sub mnOptimasiDB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnOptimasiDB.Click
@@ -462,7 +462,7 @@ Partial Public Class fmData
             filehilang = New fileKUtabel
             ' Missing paths are written tab-separated, numbered from 1, to daftarHilang.txt in the
             ' Documents folder.
-            filehilang.keFile(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\daftarHilang.txt", Chr(9), fileTidakAda)
+            filehilang.keFile(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\daftarHilang.txt", vbTab, fileTidakAda)
             Me.Cursor = Cursors.Default
 
         End If
@@ -485,12 +485,12 @@ Partial Public Class fmData
             ' else as tab-separated. A table without exactly 26 columns is ignored without a
             ' message.
             If Path.GetExtension(openDlg.FileName.ToString) = ".csv" Then
-                tbtmp = bacaLangit.keTabel(openDlg.FileName.ToString, Chr(44))
+                tbtmp = bacaLangit.keTabel(openDlg.FileName.ToString, ",")
                 If tbtmp.Columns.Count = 26 Then
                     Background.cfg.dtJaldaLia.Merge(tbtmp)
                 End If
             Else
-                tbtmp = bacaLangit.keTabel(openDlg.FileName.ToString, Chr(9))
+                tbtmp = bacaLangit.keTabel(openDlg.FileName.ToString, vbTab)
                 If tbtmp.Columns.Count = 26 Then
                     Background.cfg.dtJaldaLia.Merge(tbtmp)
                 End If
