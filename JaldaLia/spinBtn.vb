@@ -1,7 +1,7 @@
 Public Class spinBtn
 
     Private startup As Double = 50 'berapa posisi awal diputar
-    Private i As Integer = -135
+    Private sudutPutar As Integer = -135
     Private pembanding As Integer = 80
     Private hasil As Double = 0
     Public kembalian As Double = 0
@@ -25,10 +25,10 @@ Public Class spinBtn
 
         Dim g As Graphics = e.Graphics
         g.TranslateTransform(bsarP, bsarL)
-        g.RotateTransform(i)
+        g.RotateTransform(sudutPutar)
         g.DrawImage(My.Resources.Resources.TblSpin, -bsarP, -bsarL, pw, ph)
         ' Undoes the rotation so the text stays upright.
-        g.RotateTransform(-i)
+        g.RotateTransform(-sudutPutar)
         If Me.BelakangKoma = 0 Then
             Me.Label1.Text = CInt(kembalian).ToString
         Else
@@ -88,11 +88,11 @@ Public Class spinBtn
     Private Sub sudut(ByVal x As Integer, ByVal y As Integer)
         Dim mx As Integer = x - Me.Width / 2
         Dim my As Integer = y - Me.Height / 2
-        ' Screen y grows downward, so the negated arguments give 90 for straight up (i = 0,
-        ' upright), 0 for left (hasil 45) and 180 for right (hasil 225).
+        ' Screen y grows downward, so the negated arguments give 90 for straight up (sudutPutar =
+        ' 0, upright), 0 for left (hasil 45) and 180 for right (hasil 225).
         Dim a As Integer = Math.Atan2(-my, -mx) * 180 / Math.PI
-        i = a - 90
-        hasil = i + 135
+        sudutPutar = a - 90
+        hasil = sudutPutar + 135
         ' Pointer angles strictly between -90 and 0 fall in the gap at the bottom of the dial, so
         ' nothing is redrawn and Mutar is not raised.
         If hasil >= 0 Or hasil <= -90 Then
@@ -104,8 +104,6 @@ Public Class spinBtn
 
             ' Maps the 270-degree sweep to a percentage, e.g. 135 degrees gives 50.
             hasil = hasil / 270 * 100
-            Dim kemajuan As Double = hasil / 100 * totalAngka
-
             ' totalAngka is only recomputed in Load and setHasil; before that it is 0 and the
             ' value stays 0.
             kembalian = hasil / 100 * totalAngka
@@ -148,20 +146,20 @@ Public Class spinBtn
         hasilpersen = (startup - nilaiMinimum) / totalAngka * 100
         kembalian = startup
         ' -135 is the minimum position; 50% gives 0, the upright knob.
-        i = i + hasilpersen / 100 * 270
+        sudutPutar = sudutPutar + hasilpersen / 100 * 270
 
     End Sub
     Public Sub setHasil(ByVal hasilnya As Double)
         ' Resets the angle so repeated calls do not add up; Load relies on the initial -135
         ' instead.
-        i = -135
+        sudutPutar = -135
 
         totalAngka = nilaiMaksimum - nilaiMinimum
 
         Dim hasilpersen As Double = 0
         hasilpersen = (hasilnya - nilaiMinimum) / totalAngka * 100
         kembalian = hasilnya
-        i = i + hasilpersen / 100 * 270
+        sudutPutar = sudutPutar + hasilpersen / 100 * 270
 
         Me.PictureBox1.Invalidate()
 
