@@ -139,30 +139,23 @@ Public Class spinBtn
 
         fnt = New Font(Me.Label1.Font.Name, Me.Height / 4, FontStyle.Bold, GraphicsUnit.Pixel)
         Me.Label1.Font = fnt
-        totalAngka = nilaiMaksimum - nilaiMinimum
-
-        Dim hasilpersen As Double = 0
-        ' The start value counts from the minimum, so 0 in -50..50 gives 50%.
-        hasilpersen = (startup - nilaiMinimum) / totalAngka * 100
-        kembalian = startup
-        ' -135 is the minimum position; 50% gives 0, the upright knob.
-        sudutPutar = sudutPutar + hasilpersen / 100 * 270
+        aturSudut(startup)
 
     End Sub
     Public Sub setHasil(ByVal hasilnya As Double)
-        ' Resets the angle so repeated calls do not add up; Load relies on the initial -135
-        ' instead.
-        sudutPutar = -135
-
-        totalAngka = nilaiMaksimum - nilaiMinimum
-
-        Dim hasilpersen As Double = 0
-        hasilpersen = (hasilnya - nilaiMinimum) / totalAngka * 100
-        kembalian = hasilnya
-        sudutPutar = sudutPutar + hasilpersen / 100 * 270
+        aturSudut(hasilnya)
 
         Me.PictureBox1.Invalidate()
 
         RaiseEvent Mutar()
+    End Sub
+
+    ' Takes the value and turns the knob to it, both from the minimum: 0 in -50..50 is 50%, and -135 degrees is
+    ' the minimum position, so 50% gives 0, the upright knob.
+    Private Sub aturSudut(ByVal nilai As Double)
+        totalAngka = nilaiMaksimum - nilaiMinimum
+        Dim hasilpersen As Double = (nilai - nilaiMinimum) / totalAngka * 100
+        kembalian = nilai
+        sudutPutar = -135 + hasilpersen / 100 * 270
     End Sub
 End Class
